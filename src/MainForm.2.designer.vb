@@ -1,0 +1,49 @@
+Partial Class MainForm
+	Inherits System.Windows.Forms.Form
+	
+	Friend WithEvents ButtonKeyNo3 As System.Windows.Forms.Button
+	Friend WithEvents ButtonKeyNo2 As System.Windows.Forms.Button
+	Friend WithEvents ButtonKeyNo1 As System.Windows.Forms.Button
+	Friend WithEvents ButtonKeyNo4 As System.Windows.Forms.Button
+	Friend WithEvents ButtonKeyNo5 As System.Windows.Forms.Button
+	Friend WithEvents ButtonKeyNo0 As System.Windows.Forms.Button
+	Friend WithEvents ButtonKeyNoPoint As System.Windows.Forms.Button
+	Friend WithEvents ButtonKeyNo9 As System.Windows.Forms.Button
+	Friend WithEvents ButtonKeyNo8 As System.Windows.Forms.Button
+	Friend WithEvents ButtonKeyNo7 As System.Windows.Forms.Button
+	Friend WithEvents ButtonKeyNo6 As System.Windows.Forms.Button
+	Friend WithEvents PanelKeyBack As System.Windows.Forms.Panel
+	Friend WithEvents TimerComOpen As System.Windows.Forms.Timer
+	Friend WithEvents TimerComClose As System.Windows.Forms.Timer
+	Friend WithEvents PictureDial As System.Windows.Forms.PictureBox
+	Friend WithEvents TimerComCont As System.Windows.Forms.Timer
+	Friend WithEvents TimerComErr As System.Windows.Forms.Timer
+	Friend WithEvents ButtonKeyMHz As System.Windows.Forms.Button
+	Friend WithEvents ButtonKeykHz As System.Windows.Forms.Button
+	Friend WithEvents ButtonKeyCE As System.Windows.Forms.Button
+	Friend WithEvents TimerOpen As System.Windows.Forms.Timer
+	Friend WithEvents PictureDialBack As System.Windows.Forms.PictureBox
+	Friend WithEvents TimerDialDraw As System.Windows.Forms.Timer
+	Friend WithEvents TimerDial As System.Windows.Forms.Timer
+	Friend WithEvents TimerSendRf As System.Windows.Forms.Timer
+	Friend WithEvents ButtonBankStart As System.Windows.Forms.Button
+	Friend WithEvents PanelComMoni As System.Windows.Forms.Panel
+	Friend WithEvents LabelComMoni As System.Windows.Forms.Label
+	Friend WithEvents ButtonStop As System.Windows.Forms.Button
+	Friend WithEvents TimerComLm As System.Windows.Forms.Timer
+	Friend WithEvents PictureSignalMater As System.Windows.Forms.PictureBox
+	Friend WithEvents LabelbaseMsg5 As System.Windows.Forms.Label
+	Friend WithEvents LabelbaseMsg6 As System.Windows.Forms.Label
+	Friend WithEvents ComboSqelLevel As System.Windows.Forms.ComboBox
+	Friend WithEvents PictureDialVol As System.Windows.Forms.PictureBox
+	Friend WithEvents PictureDialSque As System.Windows.Forms.PictureBox
+	Friend WithEvents TimerSignalMater As System.Windows.Forms.Timer
+	Friend WithEvents PictureSignalMaterBk As System.Windows.Forms.PictureBox
+	Friend WithEvents TimerDialVolDraw As System.Windows.Forms.Timer
+	Friend WithEvents TimerDialSqueDraw As System.Windows.Forms.Timer
+	Friend WithEvents LabelDispVfoMsg1 As System.Windows.Forms.Label
+	Friend WithEvents LabelDebugDisp As System.Windows.Forms.Label
+	Friend WithEvents PanelVol As System.Windows.Forms.Panel
+	Friend WithEvents PanelHz7Seg As System.Windows.Forms.Panel
+	Friend WithEvents LabelMHz As System.Windows.Forms.Label
+End Class
