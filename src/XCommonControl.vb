@@ -115,6 +115,15 @@ Module XCommonControl
     Public Const CSendSR As Short = 30
     Public Const CSendMA As Short = 40
 
+    '　受信完了の種別（送信コマンドの種別と同じ値）
+    Public Const LM0_ON As Short = 0
+    Public Const LM3_ON As Short = 3
+    Public Const LM4_ON As Short = 4
+    Public Const LM5_ON As Short = 5
+    Public Const LM7_ON As Short = 7
+    Public Const LM11_ON As Short = 11
+    Public Const LM40_ON As Short = 40
+
     Public Const CSendLM As Short = 99
     Public Const CSendKeyOnOff As Short = 1000
     Public Const CSendKeyCom As Short = 1001
