@@ -731,7 +731,6 @@ Partial Public Class MainForm
                 ' A nonzero pCommErrorFlg closes the port, and the message depends on the code: 3
                 ' is send, 4 is receive, 2 is open, and any other code is generic.
                 funcComClose()
-                funcComCloseDisp()
                 If pCommErrorFlg = 3 Then
                     errDisp("伝送（送信）エラーが発生しました")
                 ElseIf pCommErrorFlg = 4 Then
@@ -741,7 +740,10 @@ Partial Public Class MainForm
                 Else
                     errDisp("伝送エラーが発生しました")
                 End If
+                funcComCloseDisp()
+                pComSeartch = False
                 funcComCloseMain()
+                funcVFODispClear()
             End If
 
         Catch err

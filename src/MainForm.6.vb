@@ -103,12 +103,14 @@ Partial Public Class MainForm
 
     '通信エラーが発生時
     Private Sub TimerComErr_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerComErr.Tick
-        ' Disabled first so a single error shows the message only once. The close timer is started
-        ' only after the message call returns.
+        ' Disabled first so a single error shows the message only once. The window is then closed
+        ' down as a power-off by the user does (funcComCloseMain starts the close timer).
         TimerComErr.Enabled = False
         LabelComMoni.Visible = False
         ErrorControl.errDisp("通信エラーが発生しました" & vbCrLf & "システムの確認を行ってください")
-        TimerComClose.Enabled = True
+        pComSeartch = False
+        funcComCloseMain()
+        funcVFODispClear()
     End Sub
     '数字のキー入力時処理
     Private Sub keyInputControl(ByVal inStr As String)

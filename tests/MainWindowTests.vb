@@ -8,6 +8,7 @@ Public Class MainWindowTests
     Public Sub StartReadsSettingsAndFillsLists()
         RunUi(Sub()
                   Dim main As MainForm = StartMain()
+                  PowerOff(main)
                   Assert.True(IO.File.Exists(IniFileControl.dirCurStr & IniFileControl.CXComIFile))
                   Assert.Equal(256, main.ComboVol.Items.Count)
                   Assert.Equal(256, main.ComboSqelLevel.Items.Count)
@@ -21,6 +22,7 @@ Public Class MainWindowTests
     Public Sub EndAsksAndNoKeepsTheWindow()
         RunUi(Sub()
                   Dim main As MainForm = StartMain()
+                  PowerOff(main)
                   Dim asked As String = Nothing
                   AnswerDialog(Of ErrorForm)(Sub(f)
                                                  asked = f.LabelErrorMsg.Text
@@ -37,6 +39,7 @@ Public Class MainWindowTests
     Public Sub ComSetOpensEditFormAndCancelKeepsThePort()
         RunUi(Sub()
                   Dim main As MainForm = StartMain()
+                  PowerOff(main)
                   Dim savedPort As Short = pComPort
                   Dim shown As String = Nothing
                   pComPort = 4

@@ -45,6 +45,38 @@ Module UiHelper
         Return main
     End Function
 
+    ' Opens the link to the receiver stand-in on COM1 with POWER, if it is not open yet.
+    Public Sub PowerOn(ByVal main As MainForm)
+        If Not pComOpen Then
+            pComPort = 0
+            Fire(main.LabelPewer, "OnClick", EventArgs.Empty)
+        End If
+        WaitFor(Function() pComOpen And keyInputFlag = 1003 And sDataWpoint = sDataRpoint)
+    End Sub
+
+    ' Closes the link with POWER, if it is open.
+    Public Sub PowerOff(ByVal main As MainForm)
+        If pComOpen Then
+            WaitFor(Function() keyInputFlag = 1003 And sDataWpoint = sDataRpoint)
+            Fire(main.LabelPewer, "OnClick", EventArgs.Empty)
+        End If
+        WaitFor(Function() Not pComOpen And Not baseButtonFlag)
+    End Sub
+
+    ' What the comm log window lists ("S:" sent, "R:" received), newest last.
+    Public Function ComLog() As List(Of String)
+        Return pLogComForm.ListBoxComLog.Items.Cast(Of String)().ToList()
+    End Function
+
+    ' Waits until the receiver has acknowledged the command (its "S:" line followed by "R:").
+    Public Sub WaitSentAndAnswered(ByVal command As String)
+        WaitFor(Function()
+                    Dim log As List(Of String) = ComLog()
+                    Dim i As Integer = log.LastIndexOf("S:" & command)
+                    Return i >= 0 AndAlso log.Skip(i + 1).Any(Function(l) l.StartsWith("R:"))
+                End Function)
+    End Sub
+
     ' Pumps the message loop until the condition holds; fails the test after the time limit.
     Public Sub WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Double = 15)
         Dim limit As Date = Now.AddSeconds(seconds)
