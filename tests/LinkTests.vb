@@ -172,4 +172,24 @@ Public Class LinkTests
               End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ReceiverSilenceIsReportedAndLeavesTheWindowPoweredOff()
+        RunUi(Sub()
+                  Dim main As MainForm = StartMain()
+                  PowerOn(main)
+                  Dim message As String = Nothing
+                  AnswerDialog(Of ErrorForm)(Sub(f)
+                                                 message = f.LabelErrorMsg.Text
+                                                 f.ButtonOK2.PerformClick()
+                                             End Sub)
+                  pComSeartch = True
+                  func35GRComDataSet("EX0", CSendACKEND)
+                  WaitFor(Function() message IsNot Nothing And Not pComOpen And Not baseButtonFlag, 60)
+                  Pump(200)
+                  Assert.Contains("通信エラーが発生しました", message)
+                  Assert.True(main.PanelMenu.Visible And main.ButtonComSet.Visible And main.ButtonEND.Visible)
+                  Assert.False(pComSeartch)
+              End Sub)
+    End Sub
+
 End Class
