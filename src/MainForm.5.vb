@@ -432,7 +432,12 @@ Partial Public Class MainForm
 
                                                     If Mid(n, 1, 2) = sDataSnd Then
                                                         pFormVFOMode.openFlag = True
-                                                        muteDataSet(n)
+                                                        ' AM and RQ share kind 13; the prefix tells them apart.
+                                                        If Mid(n, 1, 2) = "RQ" Then
+                                                            squeNoiseDataSet(n)
+                                                        Else
+                                                            muteDataSet(n)
+                                                        End If
                                                         func35GRComRcvOk()
                                                         pFormVFOMode.openFlag = True
                                                     End If

@@ -194,7 +194,7 @@ Partial Public Class MainForm
                         Else
                             grSqueLevelSendSet()
                         End If
-                        opeLogOut("SQU" & pGrSqueLevelVal.ToString & ":DL")
+                        opeLogOut("SQU" & If(pGrSqueMode = 0, pGrSqueNoiseVal, pGrSqueLevelVal).ToString & ":DL")
                         TimerDial.Enabled = False
                     End If
             End Select

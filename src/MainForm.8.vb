@@ -444,13 +444,13 @@ Partial Public Class MainForm
             End If
             dialSpuePointUpDownCalc()
             squePointCalc()
-            TimerDialVolDraw.Enabled = True
+            TimerDialSqueDraw.Enabled = True
             TimerDial.Enabled = True
         End If
     End Sub
     Private Sub PictureDialSque_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureDialSque.MouseMove
         If TimerDialDraw.Enabled Then
-            pDialUpDown = calcInterval(e.X, e.Y)
+            pDialUpDown = calcVolSqueInterval(e.X, e.Y)
             If pDialUpDown = 0 Then
                 TimerDialSqueDraw.Enabled = True
                 If TimerDial.Enabled Then

@@ -479,11 +479,11 @@ CONTIME2:
                     ' The display is updated before the send here, while the VFO and step paths
                     ' update it after the send.
                     Call viewMdDataDisp(pGrMode)
+                    ' The follow-up queries go before the closing 1003, as in funcVfoChange.
+                    Call func35GRComModeChange()
                     '送信
                     func35GRComDataSet("", 1003)
                     Call opeLogOut("MODE" & pGrMode.ToString())
-                    ' func35GRComModeChange runs only after the MD send has gone out.
-                    Call func35GRComModeChange()
                     ' Mode 0 hides AGC items 0 and 2, and any other mode shows them again.
                     If pGrMode = 0 Then
                         ToolStripMenuItemAgc0.Visible = False
@@ -742,12 +742,12 @@ CONTIME2:
                 If pGrIfbw <> lIfbw Then
                     pGrIfbw = lIfbw
                     func35GRComDataSet("BW" & pGrIfbw.ToString(), 0)
+                    Call func35GRComModeChange()
                     '送信
                     func35GRComDataSet("", 1003)
                     '各部表示
                     Call viewIfbwDataDisp(pGrIfbw)
                     Call opeLogOut("BW" & pGrIfbw.ToString())
-                    Call func35GRComModeChange()
                 End If
             End If
             Call textFocusSet()
@@ -772,14 +772,13 @@ CONTIME2:
                     pGrIfbw = pGrIfbw + 1
                 End If
                 func35GRComDataSet("BW" & pGrIfbw.ToString(), 0)
+                ' The follow-up queries go before the closing 1003, as in the menu handler.
+                Call func35GRComModeChange()
                 '送信
                 func35GRComDataSet("", 1003)
                 '各部表示
                 Call viewIfbwDataDisp(pGrIfbw)
                 Call opeLogOut("BW" & pGrIfbw.ToString())
-                ' func35GRComModeChange runs after the BW send and the log, as in the menu
-                ' handler.
-                Call func35GRComModeChange()
             End If
             Call textFocusSet()
         Catch ex As Exception

@@ -686,8 +686,8 @@ e_Exit:
             If rcvData.Length >= 3 Then
                 pGrHpf = CShort(Mid$(rcvData, 3, 3))
             End If
-            ' The HPF, LPF, de-emphasis and AGC indexes are limited to 0..3, and anything higher
-            ' becomes 0.
+            ' The HPF, LPF and AGC indexes are limited to 0..3 (de-emphasis to 0..4), and anything
+            ' higher becomes 0.
             If pGrHpf > 3 Then
                 pGrHpf = 0
             End If
@@ -720,7 +720,7 @@ e_Exit:
             If rcvData.Length >= 3 Then
                 pGrDeEmphasis = CShort(Mid$(rcvData, 3, 3))
             End If
-            If pGrDeEmphasis > 3 Then
+            If pGrDeEmphasis > CGrDeEmphasisMax Then
                 pGrDeEmphasis = 0
             End If
             Call deEmphasisDataDisp(pGrDeEmphasis)

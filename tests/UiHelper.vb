@@ -51,13 +51,18 @@ Module UiHelper
             pComPort = 0
             Fire(main.LabelPewer, "OnClick", EventArgs.Empty)
         End If
-        WaitFor(Function() pComOpen And keyInputFlag = 1003 And sDataWpoint = sDataRpoint)
+        WaitIdle()
+    End Sub
+
+    ' Waits until every queued command is answered and the window takes input again.
+    Public Sub WaitIdle()
+        WaitFor(Function() pComOpen And keyInputFlag = 1003 And sDataWpoint = sDataRpoint And sDataFlag = 0)
     End Sub
 
     ' Closes the link with POWER, if it is open.
     Public Sub PowerOff(ByVal main As MainForm)
         If pComOpen Then
-            WaitFor(Function() keyInputFlag = 1003 And sDataWpoint = sDataRpoint)
+            WaitIdle()
             Fire(main.LabelPewer, "OnClick", EventArgs.Empty)
         End If
         WaitFor(Function() Not pComOpen And Not baseButtonFlag)
@@ -75,6 +80,19 @@ Module UiHelper
                     Dim i As Integer = log.LastIndexOf("S:" & command)
                     Return i >= 0 AndAlso log.Skip(i + 1).Any(Function(l) l.StartsWith("R:"))
                 End Function)
+    End Sub
+
+    ' Clicks a control as a user does, then waits until the receiver has answered the command
+    ' that this sends and everything queued with it.
+    Public Sub ClickAndWait(ByVal control As Control, ByVal command As String)
+        Fire(control, "OnClick", EventArgs.Empty)
+        WaitSentAndAnswered(command)
+        WaitIdle()
+    End Sub
+
+    ' Picks a context-menu item as a user does.
+    Public Sub PickMenu(ByVal menu As ContextMenuStrip, ByVal item As ToolStripItem)
+        Fire(menu, "OnItemClicked", New ToolStripItemClickedEventArgs(item))
     End Sub
 
     ' Pumps the message loop until the condition holds; fails the test after the time limit.
