@@ -152,6 +152,12 @@ Partial Public Class FormSearchBank
             Me.Top = MainForm.Top + MainForm.Height
             Me.Left = MainForm.Left
 
+            ' 閉じている間に読み込んだバンクを表示し直す
+            For bankIndex As Integer = 0 To 19
+                pGrBankList1DataSet(bankIndex)
+            Next
+            func35GRBankSet(pSelectSetBank)
+
             funcTextBankLFreq()
 
             textFocusSet()
@@ -251,9 +257,9 @@ Partial Public Class FormSearchBank
         TextBankLFreq.Text = rfDataDispChange(pGrBank(selectBank).sl)
         TextBankHFreq.Text = rfDataDispChange(pGrBank(selectBank).su)
 
-        funcAuModeSet(pGrBank(selectBank).au)
+        bankAuDispSelectSet(pGrBank(selectBank).au, -1)
 
-        auDataDisp(pGrBank(selectBank).sj)
+        bankSjDispSelectSet(pGrBank(selectBank).sj, -1)
 
         ' Setting Text to an item's text selects that item. This can raise SelectedIndexChanged,
         ' which writes st back and logs a STEP line.
@@ -393,7 +399,7 @@ Partial Public Class FormSearchBank
         End Try
     End Sub
 
-    Private Sub RadioBankSj0_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles RadioBankSj0.DragEnter
+    Private Sub RadioBankSj0_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioBankSj0.Enter
         Try
             '数値入力
             If pDispFFTIn = "" Or pDispFFTIn = pDispFFTBk Then

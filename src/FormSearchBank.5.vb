@@ -283,6 +283,10 @@ Partial Public Class FormSearchBank
     '*                  なし
     '********************************************
     Private Sub dispControlLockUnlock(ByVal flag As Boolean)
+        DataGridViewBank.Enabled = flag
+        MainForm.ComboSearchBank.Enabled = flag
+        MainForm.ButtonBANKRead.Enabled = flag
+        MainForm.ButtonBANKWrite.Enabled = flag
     End Sub
 
     '********************************************

@@ -321,9 +321,9 @@ ErrorQGrBankmd:
 			On Error GoTo ErrorQGrBankst
             'ステップ
             XCommonControl.pGrBank(ii).st = GetPrivateProfileInt(CSetData, bankNo & CSetStep, CInt(XCommonControl.pGrBank(ii).st), dirCurStr & CXComIFile)
-            ' Steps are accepted only from 12500 to 999999 Hz. For example, a stored 9000 is
-            ' replaced by the default 12500.
-            If XCommonControl.pGrBank(ii).st < 12500 Or XCommonControl.pGrBank(ii).st > CMstStepMaxHz Then
+            ' Steps are accepted from 1 to 999999 Hz; anything else is replaced by the default
+            ' 12500.
+            If XCommonControl.pGrBank(ii).st < CMstStepMiniHz Or XCommonControl.pGrBank(ii).st > CMstStepMaxHz Then
                 XCommonControl.pGrBank(ii).st = CMstStepDefHz
             End If
 			
@@ -368,8 +368,8 @@ ErrorQGrBanklpf:
             'deEmphasis
 
             XCommonControl.pGrBank(ii).deEmphasis = CShort(GetPrivateProfileInt(CSetData, bankNo & CSetDeEmphasis, CInt(XCommonControl.pGrBank(ii).deEmphasis), dirCurStr & CXComIFile))
-            ' De-emphasis is valid from 0 to 3 and defaults to 3.
-            If XCommonControl.pGrBank(ii).deEmphasis < 0 Or XCommonControl.pGrBank(ii).deEmphasis > 3 Then
+            ' De-emphasis is valid from 0 to 4 and defaults to 3.
+            If XCommonControl.pGrBank(ii).deEmphasis < 0 Or XCommonControl.pGrBank(ii).deEmphasis > CGrDeEmphasisMax Then
                 XCommonControl.pGrBank(ii).deEmphasis = 3
             End If
 
@@ -435,8 +435,8 @@ ErrorScanAutoSet:
 	
     ''' <summary>
     ''' Reads one title per line into banks 0 to 19 in file order. A shorter file leaves the later
-    ''' titles as they were, and any error is ignored. The file is read with the system ANSI code
-    ''' page, while funcBankTitleWrite writes Shift-JIS.
+    ''' titles as they were, and any error is ignored. The file is read in Shift-JIS, as
+    ''' funcBankTitleWrite writes it.
     ''' </summary>
     Private Sub funcBankTitleRead()
 
@@ -445,7 +445,7 @@ ErrorScanAutoSet:
             Dim ii As Integer
 			
             If XCommonControl.fileFindCheck(kakuFile) Then
-                Dim SR As New System.IO.StreamReader(kakuFile, System.Text.Encoding.Default)
+                Dim SR As New System.IO.StreamReader(kakuFile, System.Text.Encoding.GetEncoding("shift_jis"))
                 For ii = 0 To 19
                     ' Peek returns -1 at end of file.
                     If SR.Peek() < 0 Then Exit For

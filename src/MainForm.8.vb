@@ -751,6 +751,7 @@ Partial Public Class MainForm
             If pFormSearchBankFlag Then
                 pSelectSetBank = pGrBankNo
                 pFormSearchBank.DataGridViewBank.CurrentCell = pFormSearchBank.DataGridViewBank(0, pSelectSetBank)
+                pFormSearchBank.func35GRBankSet(pSelectSetBank)
             End If
 
         Catch ex As System.Exception

@@ -130,6 +130,25 @@ Module UiHelper
         poll.Start()
     End Sub
 
+    ' Answers every ErrorForm shown from now on (yes where it asks, else OK) and collects their
+    ' messages, until the returned timer is disposed.
+    Public Function AnswerErrorForms(ByVal messages As List(Of String)) As Windows.Forms.Timer
+        Dim answered As New HashSet(Of Form)
+        Dim poll As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler poll.Tick, Sub()
+                                  For Each f As Form In Application.OpenForms
+                                      Dim dialog As ErrorForm = TryCast(f, ErrorForm)
+                                      If dialog IsNot Nothing AndAlso dialog.Visible AndAlso answered.Add(dialog) Then
+                                          messages.Add(dialog.LabelErrorMsg.Text)
+                                          If dialog.ButtonOK1.Visible Then dialog.ButtonOK1.PerformClick() Else dialog.ButtonOK2.PerformClick()
+                                          Exit For
+                                      End If
+                                  Next
+                              End Sub
+        poll.Start()
+        Return poll
+    End Function
+
     ' Raises a control's event as a user action does, e.g. Fire(label, "OnClick", EventArgs.Empty).
     Public Sub Fire(ByVal target As Object, ByVal onMethod As String, ByVal args As EventArgs)
         target.GetType().GetMethod(onMethod, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
