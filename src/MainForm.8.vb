@@ -200,6 +200,7 @@ Partial Public Class MainForm
             LabelVfoStepFreq.Text = ""
             LabelVfoStepFreqSub.Text = ""
             LabelLmLevel.Text = ""
+            qSrdB = CSrLmMax                                    ' so that the next reading redraws the cleared label
             pGrRfAmpOffOn = 0
             viewRfAmpDataDisp(pGrRfAmpOffOn)
             pGrMute = 0

@@ -136,18 +136,26 @@ Public Class LinkTests
         RunUi(Sub()
                   Dim main As MainForm = StartMain()
                   PowerOn(main)
+                  Dim levelShown = Function() As Double
+                                       WaitIdle()
+                                       main.LabelInLm.Text = ""
+                                       WaitFor(Function() main.LabelInLm.Text <> "" And main.LabelLmLevel.Text <> "")
+                                       Return CDbl(main.LabelLmLevel.Text)
+                                   End Function
                   Dim levelAt = Function(key As String) As Double
-                                    main.LabelInLm.Text = ""
                                     main.TextVfoFreq.Text = ""
                                     For Each c As Char In key
                                         Fire(main.TextVfoFreq, "OnKeyPress", New KeyPressEventArgs(c))
                                     Next
                                     Fire(main.TextVfoFreq, "OnKeyDown", New KeyEventArgs(Keys.Enter))
-                                    WaitFor(Function() main.LabelInLm.Text <> "" And keyInputFlag = 1003)
-                                    WaitFor(Function() main.LabelInLm.Text <> "" And main.LabelLmLevel.Text <> "")
-                                    Return CDbl(main.LabelLmLevel.Text)
+                                    WaitSentAndAnswered("RF" & CDbl(key).ToString("0.000000"))
+                                    Return levelShown()
                                 End Function
                   Dim onCarrier As Double = levelAt("21")
+                  ' Powered off and on again at the same level, the cleared label is shown again.
+                  PowerOff(main)
+                  PowerOn(main)
+                  Assert.Equal(onCarrier, levelShown())
                   Dim offCarrier As Double = levelAt("21.02")
                   Assert.True(onCarrier > offCarrier, onCarrier & " <= " & offCarrier)
               End Sub)

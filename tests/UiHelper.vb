@@ -5,7 +5,8 @@ Imports System.Windows.Forms
 Imports X35GR
 
 ' The program reaches its main window through the per-thread default instance (My.Forms), so
-' every test body runs on one shared thread that shows that window once.
+' every test body runs on one shared thread that shows that window once, in a fixed order.
+<Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
 Module UiHelper
     Private ReadOnly queue As New BlockingCollection(Of Action)
     Private uiThread As Thread
