@@ -70,7 +70,7 @@ Public Class ReceiverSettingsTests
                   Dim main As MainForm = StartMain()
                   PowerOn(main)
                   If pGrDeEmphasis = 4 Then ClickAndWait(main.LabelDeEmphasis, "EN0")
-                  PickMenu(main.ContextMenuStripDeEmphasis, main.ToolStripMenuItemDeEmphasis4)
+                  Fire(main.ContextMenuStripDeEmphasis, "OnItemClicked", New ToolStripItemClickedEventArgs(main.ToolStripMenuItemDeEmphasis4))
                   WaitSentAndAnswered("EN4")
                   Assert.Equal("750us", main.LabelDeEmphasis.Text)
                   ClickAndWait(main.LabelVFO, "V" & pGrVfoName((pGrVfoNo + 1) Mod 6))

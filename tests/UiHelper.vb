@@ -91,11 +91,6 @@ Module UiHelper
         WaitIdle()
     End Sub
 
-    ' Picks a context-menu item as a user does.
-    Public Sub PickMenu(ByVal menu As ContextMenuStrip, ByVal item As ToolStripItem)
-        Fire(menu, "OnItemClicked", New ToolStripItemClickedEventArgs(item))
-    End Sub
-
     ' Pumps the message loop until the condition holds; fails the test after the time limit.
     Public Sub WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Double = 15)
         Dim limit As Date = Now.AddSeconds(seconds)
