@@ -281,6 +281,9 @@ Partial Public Class FormSearchBank
 
         TextBankText.Text = pGrBank(selectBank).tt
 
+        ' The TextChanged handlers above leave another box's text in pDispFFTIn, so editing
+        ' starts again from this bank's START with nothing pending.
+        funcTextBankLFreq()
     End Sub
 
     '************************************************************

@@ -36,6 +36,8 @@ Public Class BankTests
                   Assert.Equal(2, pGrBankNo)
                   Assert.Equal(2, pSelectSetBank)
                   Assert.Equal("30.500000", w.TextBankLFreq.Text)
+                  Fire(w.TextBankLFreq, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                  Assert.Equal(30500000UL, pGrBank(2).sl)
               End Sub)
     End Sub
 
@@ -142,9 +144,7 @@ Public Class BankTests
                   EnterText(w.TextBankLFreq, "100.5")
                   main.ButtonBANK.PerformClick()
                   Assert.False(w.Visible)
-                  main.ButtonBANKRead.PerformClick()
-                  WaitSentAndAnswered("SR19")
-                  WaitIdle()
+                  ReadAll(main)
                   Assert.Contains("ＢＡＮＫを全て読み込みます", messages.Last())
                   Assert.Equal(100000000UL, pGrBank(6).sl)
                   Assert.Equal(pGrBank(6).tt, main.ComboSearchBank.Items(6))
@@ -154,6 +154,31 @@ Public Class BankTests
                   Assert.Equal("100.000000", w.TextBankLFreq.Text)
                   End Using
               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReadAllLeavesTheShownBankToBeEditedFromItsOwnStart()
+        RunUi(Sub()
+                  Dim main As MainForm = StartMain()
+                  PowerOn(main)
+                  Using answering As Timer = AnswerErrorForms(New List(Of String))
+                      Dim w As FormSearchBank = OpenBankWindow(main)
+                      SelectBank(w, 12)
+                      ReadAll(main)
+                      Dim start As ULong = pGrBank(12).sl
+                      EnterText(w.TextBankHFreq, CStr(pGrBank(12).su / 1000000 - 0.5))
+                      Fire(w.TextBankText, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                      ReadAll(main)
+                      Fire(w.TextBankLFreq, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                      Assert.Equal(start, pGrBank(12).sl)
+                  End Using
+              End Sub)
+    End Sub
+
+    Private Sub ReadAll(ByVal main As MainForm)
+        main.ButtonBANKRead.PerformClick()
+        WaitSentAndAnswered("SR19")
+        WaitIdle()
     End Sub
 
     <Fact>
