@@ -22,6 +22,12 @@ Public Class BankTests
         Fire(box, "OnKeyDown", New KeyEventArgs(Keys.Enter))
     End Sub
 
+    Private Sub ReadAll(ByVal main As MainForm)
+        main.ButtonBANKRead.PerformClick()
+        WaitSentAndAnswered("SR19")
+        WaitIdle()
+    End Sub
+
     <Fact>
     Public Sub BankChoiceInTheMainListMovesTheOpenBankWindow()
         RunUi(Sub()
@@ -173,12 +179,6 @@ Public Class BankTests
                       Assert.Equal(start, pGrBank(12).sl)
                   End Using
               End Sub)
-    End Sub
-
-    Private Sub ReadAll(ByVal main As MainForm)
-        main.ButtonBANKRead.PerformClick()
-        WaitSentAndAnswered("SR19")
-        WaitIdle()
     End Sub
 
     <Fact>
