@@ -394,7 +394,6 @@ Partial Class FormSearchBank
         Me.ComboBankAgc.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ComboBankAgc.ForeColor = System.Drawing.Color.White
         Me.ComboBankAgc.FormattingEnabled = True
-        Me.ComboBankAgc.ItemHeight = 16
         Me.ComboBankAgc.Location = New System.Drawing.Point(63, 70)
         Me.ComboBankAgc.Name = "ComboBankAgc"
         Me.ComboBankAgc.Size = New System.Drawing.Size(66, 24)
@@ -418,7 +417,6 @@ Partial Class FormSearchBank
         Me.ComboBankDeEmphasis.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ComboBankDeEmphasis.ForeColor = System.Drawing.Color.White
         Me.ComboBankDeEmphasis.FormattingEnabled = True
-        Me.ComboBankDeEmphasis.ItemHeight = 16
         Me.ComboBankDeEmphasis.Location = New System.Drawing.Point(723, 39)
         Me.ComboBankDeEmphasis.Name = "ComboBankDeEmphasis"
         Me.ComboBankDeEmphasis.Size = New System.Drawing.Size(66, 24)
@@ -442,7 +440,6 @@ Partial Class FormSearchBank
         Me.ComboBankLpf.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ComboBankLpf.ForeColor = System.Drawing.Color.White
         Me.ComboBankLpf.FormattingEnabled = True
-        Me.ComboBankLpf.ItemHeight = 16
         Me.ComboBankLpf.Location = New System.Drawing.Point(602, 38)
         Me.ComboBankLpf.Name = "ComboBankLpf"
         Me.ComboBankLpf.Size = New System.Drawing.Size(66, 24)
@@ -466,7 +463,6 @@ Partial Class FormSearchBank
         Me.ComboBankHpf.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ComboBankHpf.ForeColor = System.Drawing.Color.White
         Me.ComboBankHpf.FormattingEnabled = True
-        Me.ComboBankHpf.ItemHeight = 16
         Me.ComboBankHpf.Location = New System.Drawing.Point(482, 38)
         Me.ComboBankHpf.Name = "ComboBankHpf"
         Me.ComboBankHpf.Size = New System.Drawing.Size(66, 24)
@@ -490,7 +486,6 @@ Partial Class FormSearchBank
         Me.ComboBankIfbw.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ComboBankIfbw.ForeColor = System.Drawing.Color.White
         Me.ComboBankIfbw.FormattingEnabled = True
-        Me.ComboBankIfbw.ItemHeight = 16
         Me.ComboBankIfbw.Location = New System.Drawing.Point(364, 39)
         Me.ComboBankIfbw.Name = "ComboBankIfbw"
         Me.ComboBankIfbw.Size = New System.Drawing.Size(66, 24)
@@ -650,7 +645,6 @@ Partial Class FormSearchBank
         Me.ComboBankHzStep.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ComboBankHzStep.ForeColor = System.Drawing.Color.White
         Me.ComboBankHzStep.FormattingEnabled = True
-        Me.ComboBankHzStep.ItemHeight = 16
         Me.ComboBankHzStep.Location = New System.Drawing.Point(614, 8)
         Me.ComboBankHzStep.Name = "ComboBankHzStep"
         Me.ComboBankHzStep.Size = New System.Drawing.Size(108, 24)

@@ -2233,7 +2233,6 @@ Partial Class MainForm
         Me.ComboSearchBank.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ComboSearchBank.ForeColor = System.Drawing.Color.White
         Me.ComboSearchBank.FormattingEnabled = True
-        Me.ComboSearchBank.ItemHeight = 16
         Me.ComboSearchBank.Location = New System.Drawing.Point(3, 1)
         Me.ComboSearchBank.Name = "ComboSearchBank"
         Me.ComboSearchBank.Size = New System.Drawing.Size(146, 24)
