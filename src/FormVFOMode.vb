@@ -386,7 +386,7 @@ Public Class FormVFOMode
             ' followed by 1003.
             If pGrPpOnOff <> ppData Then
                 pGrPpOnOff = ppData
-                viewRfAmpDataDisp(pGrPpOnOff)
+                viewPpOnOffDataDisp(pGrPpOnOff)
                 func35GRComDataSet("PP" & pGrPpOnOff, 2)                   ' pp
                 func35GRComDataSet("PP", 15)
                 func35GRComDataSet("", 1003)

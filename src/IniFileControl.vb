@@ -648,7 +648,6 @@ ErrorScanAutoSet:
             comrevFalg = False
             For ii = 0 To 19
                 If XCommonControl.qGrBank(ii).tt <> XCommonControl.pGrBank(ii).tt Then
-                    XCommonControl.qGrBank(ii).tt = XCommonControl.pGrBank(ii).tt
                     comrevFalg = True
                 End If
             Next
@@ -657,11 +656,15 @@ ErrorScanAutoSet:
                 kakuFile = dirCurStr & CXComITTFile
                 ' False overwrites the file instead of appending, so line N always holds the title
                 ' of bank N-1.
-                Dim wfilenum As New System.IO.StreamWriter(kakuFile, False, System.Text.Encoding.GetEncoding("shift_jis"))
+                Using wfilenum As New System.IO.StreamWriter(kakuFile, False, System.Text.Encoding.GetEncoding("shift_jis"))
+                    For ii = 0 To 19
+                        wfilenum.WriteLine(XCommonControl.pGrBank(ii).tt)
+                    Next
+                End Using
+                ' Only a written file counts as saved; after a failure the next save tries again.
                 For ii = 0 To 19
-                    wfilenum.WriteLine(XCommonControl.pGrBank(ii).tt)
+                    XCommonControl.qGrBank(ii).tt = XCommonControl.pGrBank(ii).tt
                 Next
-                wfilenum.Close()
             End If
 		
         Catch ex As Exception

@@ -343,7 +343,11 @@ Partial Public Class MainForm
     End Sub
     Private Sub ButtonBankDOWN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBankDOWN.Click
         Try
-            sDataSnd = "KD"
+            If pGrAttAuto = 0 Then
+                sDataSnd = "KD"
+            Else
+                sDataSnd = "KD AT"
+            End If
             commSend(sDataSnd)
             sRetCnt = 5
             sRetTime = 240

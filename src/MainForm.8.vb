@@ -508,7 +508,7 @@ Partial Public Class MainForm
     Private Sub TimerDialDraw_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerDialDraw.Tick
         TimerDialDraw.Enabled = False
         If pDialX <> 0 Then
-            If pDialXbk <> pDialX Then
+            If pDialXbk <> pDialX Or pDialYbk <> pDialY Then
                 PictureDial.Visible = False
                 PictureDial.Visible = True
                 Application.DoEvents()

@@ -38,7 +38,8 @@ Partial Public Class MainForm
             'コマンド毎に送信
             cmdBuf = ""
             ' Characters are read one at a time and all checks run only when a space is reached.
-            ' Each branch then jumps to CONTIME, so the space itself is never added to cmdBuf.
+            ' Each branch then jumps to CONTIME, which clears cmdBuf for the next command; the
+            ' whole line, spaces included, is sent once every command has passed.
             For lIndex = 1 To lCmdStr.Length
                 '区切り有り
                 If (Mid(lCmdStr, lIndex, 1) = " ") Then
@@ -46,6 +47,7 @@ Partial Public Class MainForm
                         lBuf = Mid(cmdBuf, 1, 2)
                         'パスワード入力BP
                         If (lBuf = "PW" Or lBuf = "BP") Then
+                            pFormVFOMode.openFlag = False
                             funcCommndSend = False
                             Exit Function
                         End If
@@ -91,15 +93,18 @@ Partial Public Class MainForm
                         End If
                         GoTo CONTIME
                     Else
+                        pFormVFOMode.openFlag = False
                         funcCommndSend = False
                         Exit Function
                     End If
                 End If
                 cmdBuf = cmdBuf & Mid(lCmdStr, lIndex, 1)
+                Continue For
 CONTIME:
+                cmdBuf = ""
             Next lIndex
             '送信
-            commSend(cmdBuf)
+            commSend(Trim(cmdStrIn))
             ' lbankNo decides which refresh follows the send. Zero or more means a bank refresh,
             ' and -1 means every item below is read back.
             If (lbankNo >= 0) Then
@@ -282,9 +287,9 @@ CONTIME2:
         Try
             pDebug1 = False
             pDebug2 = False
-            ' The toggle acts only when the current VFO's rf is at most 30000000. Above that, a
-            ' click only restores focus.
-            If pGrVfo(pGrVfoNo).rf <= 30000000UL Then
+            ' The toggle acts only while the port is open, no search runs and the current VFO's
+            ' rf is at most 30000000. Otherwise a click only restores focus.
+            If pGrVfo(pGrVfoNo).rf <= 30000000UL And pComOpen = True And pComSeartch = False Then
                 '通信OFF,
                 If pGrRfAmpOffOn = 0 Then
                     pGrRfAmpOffOn = 1

@@ -410,9 +410,9 @@ ErrFile:
     Public Function frSetDown(ByRef rf As UInt64, ByVal mul As Integer) As String
         On Error GoTo ErrFile
         Dim r As UInt64
-        ' Math.Abs makes a negative mul still step down. A result below zero cannot be held in
-        ' UInt64 and goes to ErrFile without updating rf.
-        r = rf - (pGrStep(pGrStepNo) * Math.Abs(mul))
+        ' Math.Abs makes a negative mul still step down. A result below zero is taken as zero,
+        ' so it stops at the 10 kHz floor like any other result below it.
+        r = Math.Max(rf - (pGrStep(pGrStepNo) * Math.Abs(mul)), 0)
         If (r < 10000) Then
             r = 10000
         ElseIf (r Mod 100 = 90) Then

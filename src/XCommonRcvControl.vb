@@ -327,13 +327,15 @@ e_Exit:
                     onStr = onStr & bnkRSet
                 End If
             Next
-            ' Text after the last space only sets the bank's in-use flag. "---" clears the bank,
-            ' and anything else leaves the bank marked in use.
-            If onStr <> "" Then
+            ' Text after the last space is a field of the bank like the others. "---" clears the
+            ' bank, and anything else leaves the bank marked in use.
+            If onStr <> "" And bnkRead Then
                 pGrBank(bnk).flag = 1
                 If onStr = "---" Then
                     Call funcBankClaer(bnk)
                     pGrBank(bnk).flag = 0
+                Else
+                    Call funcSrRcvDataSet(bnk, onStr)
                 End If
             End If
             ' The search-bank window is refreshed only while it is open. Its detail view is

@@ -11,13 +11,13 @@ Module XSpectramAna
                                   "kernel32.dll" Alias "CreateProcessA" _
                                  (ByVal lpApplicationName As String, _
                                   ByVal lpCommandLine As String, ByVal _
-                                  lpProcessAttributes As Long, ByVal _
-                                  lpThreadAttributes As Long, ByVal _
+                                  lpProcessAttributes As IntPtr, ByVal _
+                                  lpThreadAttributes As IntPtr, ByVal _
                                   bInheritHandles As Integer, ByVal _
                                   dwCreateionFlags As Integer, ByVal _
                                   lpEnvironment As Integer, ByVal _
-                                  lpCurrentDirectory As String, ByVal _
-                                  lpStartupInfo As STARTUPINFO, ByVal _
+                                  lpCurrentDirectory As String, ByRef _
+                                  lpStartupInfo As STARTUPINFO, ByRef _
                                   lpProcessInformation As PROCESS_INFORMATION _
                                  ) As Integer
 

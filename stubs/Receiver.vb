@@ -54,6 +54,11 @@ Public Class Receiver
         Dim arg As String = If(cmd.Length > 2, cmd.Substring(2), "")
         Dim n As Double
 
+        ' Several commands on one line (the command box) are each applied; one reply answers them.
+        If cmd.Contains(" ") AndAlso Array.IndexOf({"SE", "KU", "KD"}, head) < 0 Then
+            Return If(cmd.Split(" "c).All(Function(part) Receive(part) = ""), "", "?")
+        End If
+
         ' The next ordinary command ends a search; these go on with it.
         If searching And Array.IndexOf({"KU", "KD", "VL", "RQ", "LS", "AM", "LM"}, head) < 0 Then searching = False
 

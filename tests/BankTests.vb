@@ -158,6 +158,8 @@ Public Class BankTests
                   Assert.Equal("100.000000", w.DataGridViewBank.Rows(6).Cells(1).Value)
                   SelectBank(w, 6)
                   Assert.Equal("100.000000", w.TextBankLFreq.Text)
+                  srDataSet("SR06 SL100.500000")
+                  Assert.Equal("100.500000", w.TextBankLFreq.Text)
                   End Using
               End Sub)
     End Sub
@@ -195,7 +197,7 @@ Public Class BankTests
                   EnterText(w.TextBankLFreq, "144.98")
                   EnterText(w.TextBankHFreq, "145.02")
                   w.ComboBankHzStep.SelectedIndex = 6
-                  Fire(w.RadioBankAtt0, "OnClick", EventArgs.Empty)
+                  Fire(w.RadioBankAttAuto, "OnClick", EventArgs.Empty)
                   main.ButtonBankStart.PerformClick()
                   WaitFor(Function() main.LabelVfoFreq.Text = "144.980000" And main.ButtonBankUP.Enabled)
                   Assert.True(pComSeartch)
@@ -205,6 +207,7 @@ Public Class BankTests
                   WaitFor(Function() main.LabelVfoFreq.Text = "144.985000" And main.ButtonBankUP.Enabled)
                   main.ButtonBankDOWN.PerformClick()
                   WaitFor(Function() main.LabelVfoFreq.Text = "144.980000" And main.ButtonBankDOWN.Enabled)
+                  Assert.Contains("S:KD AT", ComLog())
                   main.ButtonStop.PerformClick()
                   WaitIdle()
                   Assert.False(pComSeartch)
@@ -241,21 +244,25 @@ Public Class BankTests
                   Dim main As MainForm = StartMain()
                   PowerOn(main)
                   Dim cw As Integer = (pGrCw + 3) Mod 8
-                  main.TextCommand.Text = "CW" & cw
+                  Dim pp As Integer = 1 - pGrPpOnOff
+                  main.TextCommand.Text = "CW" & cw & " PP" & pp
                   Fire(main.TextCommand, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                   WaitSentAndAnswered("CW")
                   WaitIdle()
-                  Assert.Contains("S:CW" & cw, ComLog())
+                  Assert.Contains("S:CW" & cw & " PP" & pp, ComLog())
                   Assert.Equal(pGrCwName(cw), main.LabelCw.Text)
+                  Assert.Equal(CShort(pp), pGrPpOnOff)
 
                   Dim messages As New List(Of String)
                   Using answering As Timer = AnswerErrorForms(messages)
-                      main.TextCommand.Text = "PW0"
+                      main.TextCommand.Text = "CW" & cw & " PW0"
                       Fire(main.TextCommand, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                   End Using
                   Assert.Contains("送信不可能なコマンドです", messages.Single())
                   Assert.True(pComOpen)
-                  Assert.NotEqual("S:PW0", ComLog().Last(Function(l) l.StartsWith("S:")))
+                  Assert.DoesNotContain("PW0", ComLog().Last(Function(l) l.StartsWith("S:")))
+                  Assert.False(main.funcCommndSend("PW0"))
+                  Assert.False(pFormVFOMode.openFlag)
               End Sub)
     End Sub
 

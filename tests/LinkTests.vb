@@ -114,6 +114,18 @@ Public Class LinkTests
                   WaitFor(Function() keyInputFlag = 1003)
                   Fire(main.TextVfoFreq, "OnKeyDown", New KeyEventArgs(Keys.Down))
                   WaitFor(Function() main.LabelVfoFreq.Text = "7.050000")
+                  While pGrStep(pGrStepNo) <= 20000
+                      ClickAndWait(main.LabelVfoStepFreq, "ST" & (pGrStep((pGrStepNo + 1) Mod 18) / 1000.0).ToString("0.000"))
+                  End While
+                  For Each c As Char In "0.02"
+                      Fire(main.TextVfoFreq, "OnKeyPress", New KeyPressEventArgs(c))
+                  Next
+                  Fire(main.TextVfoFreq, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                  WaitSentAndAnswered("RF0.020000")
+                  WaitFor(Function() keyInputFlag = 1003)
+                  Fire(main.TextVfoFreq, "OnKeyDown", New KeyEventArgs(Keys.Down))
+                  WaitSentAndAnswered("RF0.010000")
+                  Assert.Equal(10000UL, pGrVfo(pGrVfoNo).rf)
               End Sub)
     End Sub
 
