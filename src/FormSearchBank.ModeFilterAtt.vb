@@ -371,7 +371,7 @@ Partial Public Class FormSearchBank
             ' This uses the same test as the mode buttons and selects code -5 for HPF.
             If (XCommonDispControl.pDispFFTIn = "") Or (XCommonDispControl.pDispFFTIn = XCommonDispControl.pDispFFTBk) Then
                 ' Hpf選択時の処理
-                funcSearchBankkHpfSelect()
+                funcSearchBankHpfSelect()
             Else
                 ' 検索個所
                 textFocusSet()
@@ -386,7 +386,7 @@ Partial Public Class FormSearchBank
     '   備考      : なし
     '   変更来歴  : 
     '--------------------------------------------------------------------------------
-    Private Sub funcSearchBankkHpfSelect()
+    Private Sub funcSearchBankHpfSelect()
         Try
             ' 受信周波数切り替え用パラメータ
             XCommonDispControl.pDispFFTIn = ""
@@ -445,7 +445,7 @@ Partial Public Class FormSearchBank
             ' This uses the same test as the mode buttons and selects code -6 for LPF.
             If (XCommonDispControl.pDispFFTIn = "") Or (XCommonDispControl.pDispFFTIn = XCommonDispControl.pDispFFTBk) Then
                 ' Lpf選択時の処理
-                funcSearchBankkLpfSelect()
+                funcSearchBankLpfSelect()
             Else
                 ' 検索個所
                 textFocusSet()
@@ -460,7 +460,7 @@ Partial Public Class FormSearchBank
     '   備考      : なし
     '   変更来歴  : 
     '--------------------------------------------------------------------------------
-    Private Sub funcSearchBankkLpfSelect()
+    Private Sub funcSearchBankLpfSelect()
         Try
             ' 受信周波数切り替え用パラメータ
             XCommonDispControl.pDispFFTIn = ""
@@ -518,7 +518,7 @@ Partial Public Class FormSearchBank
             ' This uses the same test as the mode buttons and selects code -7 for de-emphasis.
             If (XCommonDispControl.pDispFFTIn = "") Or (XCommonDispControl.pDispFFTIn = XCommonDispControl.pDispFFTBk) Then
                 ' DeEmphasis選択時の処理
-                funcSearchBankkDeEmphasisSelect()
+                funcSearchBankDeEmphasisSelect()
             Else
                 ' 検索個所
                 textFocusSet()
@@ -533,7 +533,7 @@ Partial Public Class FormSearchBank
     '   備考      : なし
     '   変更来歴  : 
     '--------------------------------------------------------------------------------
-    Private Sub funcSearchBankkDeEmphasisSelect()
+    Private Sub funcSearchBankDeEmphasisSelect()
         Try
             ' 受信周波数切り替え用パラメータ
             XCommonDispControl.pDispFFTIn = ""
@@ -590,7 +590,7 @@ Partial Public Class FormSearchBank
             ' This uses the same test as the mode buttons and selects code -8 for AGC.
             If (XCommonDispControl.pDispFFTIn = "") Or (XCommonDispControl.pDispFFTIn = XCommonDispControl.pDispFFTBk) Then
                 ' Agc選択時の処理
-                funcSearchBankkAgcSelect()
+                funcSearchBankAgcSelect()
             Else
                 ' 検索個所
                 textFocusSet()
@@ -605,7 +605,7 @@ Partial Public Class FormSearchBank
     '   備考      : なし
     '   変更来歴  : 
     '--------------------------------------------------------------------------------
-    Private Sub funcSearchBankkAgcSelect()
+    Private Sub funcSearchBankAgcSelect()
         Try
             ' 受信周波数切り替え用パラメータ
             XCommonDispControl.pDispFFTIn = ""
@@ -659,11 +659,11 @@ Partial Public Class FormSearchBank
     '--------------------------------------------------------------------------------
     Private Sub RadioBankAtt0_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioBankAtt0.Enter
         Try
-            ' All five attenuator buttons share funcSearchBankkAttSelect, so they all set the same
+            ' All five attenuator buttons share funcSearchBankAttSelect, so they all set the same
             ' code, -9, whichever button gains focus.
             If XCommonDispControl.pDispFFTIn = "" Or XCommonDispControl.pDispFFTIn = XCommonDispControl.pDispFFTBk Then
                 ' Att選択処理
-                funcSearchBankkAttSelect()
+                funcSearchBankAttSelect()
 
             Else
                 ' 検索個所
@@ -703,7 +703,7 @@ Partial Public Class FormSearchBank
         Try
             If XCommonDispControl.pDispFFTIn = "" Or XCommonDispControl.pDispFFTIn = XCommonDispControl.pDispFFTBk Then
                 ' Att選択処理
-                funcSearchBankkAttSelect()
+                funcSearchBankAttSelect()
 
             Else
                 ' 検索個所
@@ -740,7 +740,7 @@ Partial Public Class FormSearchBank
         Try
             If XCommonDispControl.pDispFFTIn = "" Or XCommonDispControl.pDispFFTIn = XCommonDispControl.pDispFFTBk Then
                 ' Att選択処理
-                funcSearchBankkAttSelect()
+                funcSearchBankAttSelect()
             Else
                 ' 検索個所
                 textFocusSet()
@@ -776,7 +776,7 @@ Partial Public Class FormSearchBank
         Try
             If XCommonDispControl.pDispFFTIn = "" Or XCommonDispControl.pDispFFTIn = XCommonDispControl.pDispFFTBk Then
                 ' Att選択処理
-                funcSearchBankkAttSelect()
+                funcSearchBankAttSelect()
             Else
                 ' 検索個所
                 textFocusSet()
@@ -791,7 +791,7 @@ Partial Public Class FormSearchBank
     '   備考      : なし
     '   変更来歴  : 
     '--------------------------------------------------------------------------------
-    Private Sub RadioBankAtt330_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioBankAtt30.Click
+    Private Sub RadioBankAtt30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioBankAtt30.Click
         Try
             ' The Handles clause, not the method name, ties this handler to RadioBankAtt30. It
             ' passes code 3.
@@ -813,7 +813,7 @@ Partial Public Class FormSearchBank
         Try
             If XCommonDispControl.pDispFFTIn = "" Or XCommonDispControl.pDispFFTIn = XCommonDispControl.pDispFFTBk Then
                 ' Att選択処理
-                funcSearchBankkAttSelect()
+                funcSearchBankAttSelect()
             Else
                 ' 検索個所
                 textFocusSet()
@@ -878,7 +878,7 @@ Partial Public Class FormSearchBank
     '   備考      : なし
     '   変更来歴  : 
     '--------------------------------------------------------------------------------
-    Private Sub funcSearchBankkAttSelect()
+    Private Sub funcSearchBankAttSelect()
         Try
             ' 受信周波数切り替え用パラメータ
             XCommonDispControl.pDispFFTIn = ""

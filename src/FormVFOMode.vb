@@ -92,7 +92,7 @@ Public Class FormVFOMode
     Private Sub ComboVFOMode_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboVFOMode.SelectedIndexChanged
         'VFOコンボボックス変更イベント
         Try
-            ' Only openFlag is checked here, so a VFO change is sent even while pComSeartch is
+            ' Only openFlag is checked here, so a VFO change is sent even while pComSearch is
             ' True.
             If openFlag = False Then Exit Sub
             pGrVfoNo = ComboVFOMode.SelectedIndex                    'VFO設定
@@ -116,8 +116,8 @@ Public Class FormVFOMode
         'ステップ変更コンボボックス変更イベント
         Dim newData As ULong
         Try
-            ' Unlike the VFO selector, this handler also stays silent while pComSeartch is True.
-            If (openFlag = False) Or (pComSeartch = True) Then Exit Sub
+            ' Unlike the VFO selector, this handler also stays silent while pComSearch is True.
+            If (openFlag = False) Or (pComSearch = True) Then Exit Sub
             pGrStepNo = ComboHzStep.SelectedIndex                    'ステップ設定
             ' The log entry records the step value from pGrStep, not the list index.
             newData = pGrStep(pGrStepNo)
@@ -229,7 +229,7 @@ Public Class FormVFOMode
 
         Try
             If openFlag = False Then Exit Sub        'Form表示前
-            If pComSeartch = True Then Exit Sub      ' Com設定中
+            If pComSearch = True Then Exit Sub      ' Com設定中
 
             If rfAmpData = 0 Then
                 RadioRfAmp0.BackColor = pSelectColorOn                     ' RfAmp0 ON
@@ -260,7 +260,7 @@ Public Class FormVFOMode
     Private Sub ComboIfbw_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboIfbw.SelectedIndexChanged
         'ifbw変更コンボボックス変更イベント
         Try
-            If (openFlag = False) Or (pComSeartch = True) Then Exit Sub
+            If (openFlag = False) Or (pComSearch = True) Then Exit Sub
             ' The stored value is 1-based: index 0 is sent as "BW1".
             pGrIfbw = ComboIfbw.SelectedIndex + 1                    'Ifbw設定
             func35GRComDataSet("BW" & pGrIfbw.ToString, 0)
@@ -275,7 +275,7 @@ Public Class FormVFOMode
     Private Sub ComboHpf_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboHpf.SelectedIndexChanged
         'Hpf変更コンボボックス変更イベント
         Try
-            If (openFlag = False) Or (pComSeartch = True) Then Exit Sub
+            If (openFlag = False) Or (pComSearch = True) Then Exit Sub
             pGrHpf = ComboHpf.SelectedIndex               'Hpf設定
             func35GRComDataSet("HP" & pGrHpf.ToString, 0)
             func35GRComDataSet("", 1003)
@@ -289,7 +289,7 @@ Public Class FormVFOMode
     Private Sub ComboLpf_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboLpf.SelectedIndexChanged
         'Lpf変更コンボボックス変更イベント
         Try
-            If (openFlag = False) Or (pComSeartch = True) Then Exit Sub
+            If (openFlag = False) Or (pComSearch = True) Then Exit Sub
             pGrLpf = ComboLpf.SelectedIndex               'Lpf設定
             func35GRComDataSet("LP" & pGrLpf.ToString, 0)
             func35GRComDataSet("", 1003)
@@ -304,7 +304,7 @@ Public Class FormVFOMode
     Private Sub ComboDeEmphasis_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboDeEmphasis.SelectedIndexChanged
         'DeEmphasis変更コンボボックス変更イベント
         Try
-            If (openFlag = False) Or (pComSeartch = True) Then Exit Sub
+            If (openFlag = False) Or (pComSearch = True) Then Exit Sub
             pGrDeEmphasis = ComboDeEmphasis.SelectedIndex             'DeEmphasis設定
             func35GRComDataSet("EN" & pGrDeEmphasis.ToString, 0)
             func35GRComDataSet("", 1003)
@@ -320,7 +320,7 @@ Public Class FormVFOMode
 
         'AGC変更コンボボックス変更イベント
         Try
-            If (openFlag = False) Or (pComSeartch = True) Then Exit Sub
+            If (openFlag = False) Or (pComSearch = True) Then Exit Sub
             pGrAgc = ComboAgc.SelectedIndex                        'AGC設定
             func35GRComDataSet("AC" & pGrAgc.ToString, 0)
             func35GRComDataSet("", 1003)
@@ -336,7 +336,7 @@ Public Class FormVFOMode
 
         'DT変更コンボボックス変更イベント
         Try
-            If (openFlag = False) Or (pComSeartch = True) Then Exit Sub
+            If (openFlag = False) Or (pComSearch = True) Then Exit Sub
             ' The stored value is the list index, that is the delay in tenths of a second.
             pGrDelayTime = ComboDelayTime.SelectedIndex                        'DT設定
             ' The "00" format keeps two digits. Index 5 (0.5 s) is sent as "DT05" and index 37 as
@@ -371,9 +371,9 @@ Public Class FormVFOMode
 
     Public Sub funcPpModeSet(ByVal ppData As Short)
         Try
-            ' Unlike funcAuModeSet, this also does nothing while pComSeartch is True, including
+            ' Unlike funcAuModeSet, this also does nothing while pComSearch is True, including
             ' the colour refresh.
-            If (openFlag = False) Or (pComSeartch = True) Then Exit Sub       'Form表示前
+            If (openFlag = False) Or (pComSearch = True) Then Exit Sub       'Form表示前
 
             If ppData = 0 Then
                 RadioPp0.BackColor = pSelectColorOn                     ' Pp0 ON
@@ -402,7 +402,7 @@ Public Class FormVFOMode
         'CW SPEED変更コンボボックス変更イベント
 
         Try
-            If (openFlag = False) Or (pComSeartch = True) Then Exit Sub
+            If (openFlag = False) Or (pComSearch = True) Then Exit Sub
             pGrCw = ComboCw.SelectedIndex                        'CW設定
             func35GRComDataSet("CW" & pGrCw.ToString, 0)
             func35GRComDataSet("", 1003)

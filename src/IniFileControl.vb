@@ -98,8 +98,8 @@ Friend Module IniFileControl
 	Public Const CMstStep500Hz As ULong = 500
 	Public Const CMstStep1KHz As ULong = 1000
 	Public Const CMstStep5KHz As ULong = 5000
-	Public Const CMstStep6_25HHz As ULong = 6250
-	Public Const CMstStep8_3HHz As ULong = 8300
+	Public Const CMstStep6_25KHz As ULong = 6250
+	Public Const CMstStep8_3KHz As ULong = 8300
 	
 	Public Const CMstStep9KHz As ULong = 9000
 	

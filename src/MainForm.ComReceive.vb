@@ -480,7 +480,7 @@ Partial Public Class MainForm
 
                                                     If Mid(n, 1, 2) = sDataSnd Then
                                                         pFormVFOMode.openFlag = True
-                                                        ibfwDataSet(n)
+                                                        ifbwDataSet(n)
                                                         func35GRComRcvOk()
                                                         pFormVFOMode.openFlag = True
                                                     End If
@@ -517,7 +517,7 @@ Partial Public Class MainForm
 
                                                     If Mid(n, 1, 2) = sDataSnd Then
                                                         pFormVFOMode.openFlag = True
-                                                        dbEmphasisDataSet(n)
+                                                        deEmphasisDataSet(n)
                                                         func35GRComRcvOk()
                                                         pFormVFOMode.openFlag = True
                                                     End If
@@ -746,7 +746,7 @@ Partial Public Class MainForm
                     errDisp("伝送エラーが発生しました")
                 End If
                 funcComCloseDisp()
-                pComSeartch = False
+                pComSearch = False
                 funcComCloseMain()
                 funcVFODispClear()
             End If
@@ -793,7 +793,7 @@ Partial Public Class MainForm
 
         Try
             If normalDataSet(rcvData) Then
-                If pComSeartch Then
+                If pComSearch Then
                     TimerBankUpDownOK.Enabled = True
                 Else
                     func35GRComRcvOk()

@@ -11,7 +11,7 @@ Partial Public Class MainForm
     '=========================================================
     'コマンド列送信 @return True 送信たTrue:異常終了False
     '=========================================================
-    Public Function funcCommndSend(ByVal cmdStrIn As String) As Boolean
+    Public Function funcCommandSend(ByVal cmdStrIn As String) As Boolean
         Dim lcount As Integer
         Dim lCmdStr As String
         Dim lCmdSet As Boolean
@@ -48,7 +48,7 @@ Partial Public Class MainForm
                         'パスワード入力BP
                         If (lBuf = "PW" Or lBuf = "BP") Then
                             pFormVFOMode.openFlag = False
-                            funcCommndSend = False
+                            funcCommandSend = False
                             Exit Function
                         End If
                         'メモリーBANKの書き込み
@@ -94,7 +94,7 @@ Partial Public Class MainForm
                         GoTo CONTIME
                     Else
                         pFormVFOMode.openFlag = False
-                        funcCommndSend = False
+                        funcCommandSend = False
                         Exit Function
                     End If
                 End If
@@ -139,12 +139,12 @@ CONTIME:
 CONTIME2:
             'パネル操作中、継続中契約
             pFormVFOMode.openFlag = False
-            funcCommndSend = True
+            funcCommandSend = True
             Exit Function
         Catch ex As Exception
             'パネル操作中、継続中契約
             pFormVFOMode.openFlag = False
-            funcCommndSend = False
+            funcCommandSend = False
             Exit Function
         End Try
     End Function
@@ -216,7 +216,7 @@ CONTIME2:
         Dim lVfoNo As Integer
         Try
             '通信OFF,
-            If pComOpen = True And pComSeartch = False Then
+            If pComOpen = True And pComSearch = False Then
                 lToolItems = e.ClickedItem
                 ' The Tag must parse as a number. Otherwise CInt throws and the Catch only
                 ' restores focus.
@@ -249,7 +249,7 @@ CONTIME2:
             pDebug1 = False
             pDebug2 = False
             '通信OFF,
-            If pComOpen = True And pComSeartch = False Then
+            If pComOpen = True And pComSearch = False Then
                 ' Steps through VFO 0 to 5, wrapping from 5 or above back to 0.
                 If pGrVfoNo >= 5 Then
                     pGrVfoNo = 0
@@ -289,7 +289,7 @@ CONTIME2:
             pDebug2 = False
             ' The toggle acts only while the port is open, no search runs and the current VFO's
             ' rf is at most 30000000. Otherwise a click only restores focus.
-            If pGrVfo(pGrVfoNo).rf <= 30000000UL And pComOpen = True And pComSeartch = False Then
+            If pGrVfo(pGrVfoNo).rf <= 30000000UL And pComOpen = True And pComSearch = False Then
                 '通信OFF,
                 If pGrRfAmpOffOn = 0 Then
                     pGrRfAmpOffOn = 1
@@ -340,7 +340,7 @@ CONTIME2:
         Dim lStep As ULong
         Try
             '通信OFF,
-            If pComOpen = True And pComSeartch = False Then
+            If pComOpen = True And pComSearch = False Then
                 lToolItems = e.ClickedItem
                 lStepNo = CShort(CInt(lToolItems.Tag))
                 '現在のモードと異なる
@@ -369,7 +369,7 @@ CONTIME2:
             pDebug1 = False
             pDebug2 = False
             '通信OFF,
-            If pComOpen = True And pComSeartch = False Then
+            If pComOpen = True And pComSearch = False Then
                 ' Cycles through 18 step entries, 0 to 17, and wraps to 0, so pGrStep needs at
                 ' least 18 entries.
                 If pGrStepNo >= 17 Then
@@ -459,7 +459,7 @@ CONTIME2:
         Dim lToolItems As ToolStripMenuItem
         Try
             '通信OFF,
-            If pComOpen = True And pComSeartch = False Then
+            If pComOpen = True And pComSearch = False Then
                 lToolItems = e.ClickedItem
                 Call funcModeChange(CShort(CInt(lToolItems.Tag)))
             End If
@@ -476,7 +476,7 @@ CONTIME2:
             pDebug1 = False
             pDebug2 = False
             '通信OFF,
-            If pComOpen = True And pComSeartch = False Then
+            If pComOpen = True And pComSearch = False Then
                 ' Nothing is sent or logged when the mode is already selected.
                 If pGrMode <> wMode Then
                     pGrMode = wMode
@@ -568,7 +568,7 @@ CONTIME2:
 
         Try
             '通信OFF,
-            If pComOpen = True And pComSeartch = False Then
+            If pComOpen = True And pComSearch = False Then
                 ' Focus is restored here only on error, because funcAttChange restores it itself
                 ' when called.
                 lToolItems = e.ClickedItem
@@ -587,7 +587,7 @@ CONTIME2:
             pDebug1 = False
             pDebug2 = False
             '通信OFF,
-            If pComOpen = True And pComSeartch = False Then
+            If pComOpen = True And pComSearch = False Then
                 ' The second condition lets a manual level 0 to 3 go out while auto is on, even
                 ' when pGrAtt already holds that level. This way picking a level sets auto off.
                 If (pGrAtt <> wAtt) Or (wAtt <= 3 And pGrAttAuto = 1) Then
@@ -602,7 +602,7 @@ CONTIME2:
                     Call viewAttDataDisp(pGrAttAuto, pGrAtt)
                     ' After the lines above, pGrAttAuto is 1 exactly when wAtt is 4, so this
                     ' branch is the auto case. It sends AT4, then makes the same ("AT", 11) call
-                    ' found in the read-back list of funcCommndSend.
+                    ' found in the read-back list of funcCommandSend.
                     If ((pGrAttAuto <> 0) Or (wAtt = 4)) Then
                         pGrAttAuto = 1
                         Call opeLogOut("AT4")
@@ -649,7 +649,7 @@ CONTIME2:
             pDebug1 = False
             pDebug2 = False
             '通信OFF,
-            If pComOpen = True And pComSeartch = False Then
+            If pComOpen = True And pComSearch = False Then
                 If pGrMute <> wMute Then
                     pGrMute = wMute
                     ' The mute item is set through grMuteSendSet before the shared send call, and
@@ -694,7 +694,7 @@ CONTIME2:
             pDebug1 = False
             pDebug2 = False
             '通信OFF,
-            If pComOpen = True And pComSeartch = False Then
+            If pComOpen = True And pComSearch = False Then
                 If pGrAuOnOff <> wAuOnOff Then
                     pGrAuOnOff = wAuOnOff
                     ' Sends AU0 or AU1 depending on the new state.
@@ -716,7 +716,7 @@ CONTIME2:
     '=========================================================
     Private Sub LabelDispVfoIfbwMsg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelDispVfoIfbwMsg.Click
         Try
-            Call funcIbfwChange()
+            Call funcIfbwChange()
         Catch ex As Exception
             textFocusSet()
         End Try
@@ -727,7 +727,7 @@ CONTIME2:
     '=========================================================
     Private Sub LabelIfbw_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelIfbw.Click
         Try
-            Call funcIbfwChange()
+            Call funcIfbwChange()
         Catch ex As Exception
             textFocusSet()
         End Try
@@ -740,7 +740,7 @@ CONTIME2:
         Dim lIfbw As Short
         Try
             '通信OFF,
-            If pComOpen = True And pComSeartch = False Then
+            If pComOpen = True And pComSearch = False Then
                 lToolItems = e.ClickedItem
                 lIfbw = CShort(CInt(lToolItems.Tag))
                 '現在のモードと異なる
@@ -763,12 +763,12 @@ CONTIME2:
     '=========================================================
     'ＩＦ切り替え
     '=========================================================
-    Private Sub funcIbfwChange()
+    Private Sub funcIfbwChange()
         Try
             pDebug1 = False
             pDebug2 = False
             '通信OFF,
-            If pComOpen = True And pComSeartch = False Then
+            If pComOpen = True And pComSearch = False Then
                 ' Cycles 1 to 7 and wraps to 1, so a click never selects 0. The menu sets whatever
                 ' value its Tag holds.
                 If pGrIfbw >= 7 Then

@@ -128,7 +128,7 @@ Partial Class MainForm
         Me.ToolStripMenuItemCw7 = New System.Windows.Forms.ToolStripMenuItem
         Me.ComboDelayTime = New System.Windows.Forms.ComboBox
         Me.LabelDispPriorityReceive = New System.Windows.Forms.Label
-        Me.PanelSelectDbEmphasis = New System.Windows.Forms.Panel
+        Me.PanelSelectDeEmphasis = New System.Windows.Forms.Panel
         Me.LabelDeEmphasis = New System.Windows.Forms.Label
         Me.ContextMenuStripDeEmphasis = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.ToolStripMenuItemDeEmphasis0 = New System.Windows.Forms.ToolStripMenuItem
@@ -163,7 +163,7 @@ Partial Class MainForm
         Me.PanelSelectHpf = New System.Windows.Forms.Panel
         Me.LabelHpf = New System.Windows.Forms.Label
         Me.LabelDispVfoLpfMsg = New System.Windows.Forms.Label
-        Me.ContextMenuStripLfp = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.ContextMenuStripLpf = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.ToolStripMenuItemLpf0 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItemLpf1 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItemLpf2 = New System.Windows.Forms.ToolStripMenuItem
@@ -179,7 +179,7 @@ Partial Class MainForm
         Me.LabelDispDelayTimeSub = New System.Windows.Forms.Label
         Me.LabelDispPriorityReceiveSub = New System.Windows.Forms.Label
         Me.LabelDispCwSub = New System.Windows.Forms.Label
-        Me.PanelSelectDbEmphasisSub = New System.Windows.Forms.Panel
+        Me.PanelSelectDeEmphasisSub = New System.Windows.Forms.Panel
         Me.LabelDeEmphasisSub = New System.Windows.Forms.Label
         Me.LabelDispVfoIfbwMsgSub = New System.Windows.Forms.Label
         Me.LabelDispVfoAgcMsgSub = New System.Windows.Forms.Label
@@ -219,7 +219,7 @@ Partial Class MainForm
         Me.ButtonSqueModeNoise = New System.Windows.Forms.Button
         Me.PictureDialSque = New System.Windows.Forms.PictureBox
         Me.PictureDialVol = New System.Windows.Forms.PictureBox
-        Me.ComboSqelLevel = New System.Windows.Forms.ComboBox
+        Me.ComboSqueLevel = New System.Windows.Forms.ComboBox
         Me.LabelbaseMsg6 = New System.Windows.Forms.Label
         Me.LabelbaseMsg5 = New System.Windows.Forms.Label
         Me.PanelComMoni = New System.Windows.Forms.Panel
@@ -245,7 +245,7 @@ Partial Class MainForm
         Me.SerialPort1 = New System.IO.Ports.SerialPort(Me.components)
         Me.ButtonButtonCom = New System.Windows.Forms.Button
         Me.TimerSearching = New System.Windows.Forms.Timer(Me.components)
-        Me.LabelPewer = New System.Windows.Forms.Label
+        Me.LabelPower = New System.Windows.Forms.Label
         Me.LabelMove = New System.Windows.Forms.Label
         Me.TimerMove = New System.Windows.Forms.Timer(Me.components)
         Me.LinkLabelVer = New System.Windows.Forms.LinkLabel
@@ -267,19 +267,19 @@ Partial Class MainForm
         Me.PanelVfoControlMain.SuspendLayout()
         Me.PanelSelectCw.SuspendLayout()
         Me.ContextMenuStripCw.SuspendLayout()
-        Me.PanelSelectDbEmphasis.SuspendLayout()
+        Me.PanelSelectDeEmphasis.SuspendLayout()
         Me.ContextMenuStripDeEmphasis.SuspendLayout()
         Me.ContextMenuStripIfbw.SuspendLayout()
         Me.ContextMenuStripAgc.SuspendLayout()
         Me.PanelSelectIfbw.SuspendLayout()
         Me.ContextMenuStripHpf.SuspendLayout()
         Me.PanelSelectHpf.SuspendLayout()
-        Me.ContextMenuStripLfp.SuspendLayout()
+        Me.ContextMenuStripLpf.SuspendLayout()
         Me.PanelSelectLpf.SuspendLayout()
         Me.PanelSelectAgc.SuspendLayout()
         Me.PanelVfoControlSub.SuspendLayout()
         Me.PanelSelectCwSub.SuspendLayout()
-        Me.PanelSelectDbEmphasisSub.SuspendLayout()
+        Me.PanelSelectDeEmphasisSub.SuspendLayout()
         Me.PanelSelectIfbwSub.SuspendLayout()
         Me.PanelSelectHpfSub.SuspendLayout()
         Me.PanelSelectLpfSub.SuspendLayout()
@@ -1288,7 +1288,7 @@ Partial Class MainForm
         Me.PanelVfoControlMain.Controls.Add(Me.PanelSelectCw)
         Me.PanelVfoControlMain.Controls.Add(Me.ComboDelayTime)
         Me.PanelVfoControlMain.Controls.Add(Me.LabelDispPriorityReceive)
-        Me.PanelVfoControlMain.Controls.Add(Me.PanelSelectDbEmphasis)
+        Me.PanelVfoControlMain.Controls.Add(Me.PanelSelectDeEmphasis)
         Me.PanelVfoControlMain.Controls.Add(Me.LabelDispVfoIfbwMsg)
         Me.PanelVfoControlMain.Controls.Add(Me.LabelDispCw)
         Me.PanelVfoControlMain.Controls.Add(Me.LabelDispVfoAgcMsg)
@@ -1417,13 +1417,13 @@ Partial Class MainForm
         Me.LabelDispPriorityReceive.TabIndex = 133
         Me.LabelDispPriorityReceive.Text = "PP"
         '
-        'PanelSelectDbEmphasis
+        'PanelSelectDeEmphasis
         '
-        Me.PanelSelectDbEmphasis.Controls.Add(Me.LabelDeEmphasis)
-        Me.PanelSelectDbEmphasis.Location = New System.Drawing.Point(248, 0)
-        Me.PanelSelectDbEmphasis.Name = "PanelSelectDbEmphasis"
-        Me.PanelSelectDbEmphasis.Size = New System.Drawing.Size(49, 27)
-        Me.PanelSelectDbEmphasis.TabIndex = 128
+        Me.PanelSelectDeEmphasis.Controls.Add(Me.LabelDeEmphasis)
+        Me.PanelSelectDeEmphasis.Location = New System.Drawing.Point(248, 0)
+        Me.PanelSelectDeEmphasis.Name = "PanelSelectDeEmphasis"
+        Me.PanelSelectDeEmphasis.Size = New System.Drawing.Size(49, 27)
+        Me.PanelSelectDeEmphasis.TabIndex = 128
         '
         'LabelDeEmphasis
         '
@@ -1693,7 +1693,7 @@ Partial Class MainForm
         'LabelDispVfoLpfMsg
         '
         Me.LabelDispVfoLpfMsg.AutoSize = True
-        Me.LabelDispVfoLpfMsg.ContextMenuStrip = Me.ContextMenuStripLfp
+        Me.LabelDispVfoLpfMsg.ContextMenuStrip = Me.ContextMenuStripLpf
         Me.LabelDispVfoLpfMsg.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LabelDispVfoLpfMsg.ForeColor = System.Drawing.Color.White
         Me.LabelDispVfoLpfMsg.Location = New System.Drawing.Point(156, 4)
@@ -1702,11 +1702,11 @@ Partial Class MainForm
         Me.LabelDispVfoLpfMsg.TabIndex = 125
         Me.LabelDispVfoLpfMsg.Text = "LPF"
         '
-        'ContextMenuStripLfp
+        'ContextMenuStripLpf
         '
-        Me.ContextMenuStripLfp.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItemLpf0, Me.ToolStripMenuItemLpf1, Me.ToolStripMenuItemLpf2, Me.ToolStripMenuItemLpf3})
-        Me.ContextMenuStripLfp.Name = "ContextMenuStripVFO"
-        Me.ContextMenuStripLfp.Size = New System.Drawing.Size(98, 92)
+        Me.ContextMenuStripLpf.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItemLpf0, Me.ToolStripMenuItemLpf1, Me.ToolStripMenuItemLpf2, Me.ToolStripMenuItemLpf3})
+        Me.ContextMenuStripLpf.Name = "ContextMenuStripVFO"
+        Me.ContextMenuStripLpf.Size = New System.Drawing.Size(98, 92)
         '
         'ToolStripMenuItemLpf0
         '
@@ -1759,7 +1759,7 @@ Partial Class MainForm
         'LabelLpf
         '
         Me.LabelLpf.AutoSize = True
-        Me.LabelLpf.ContextMenuStrip = Me.ContextMenuStripLfp
+        Me.LabelLpf.ContextMenuStrip = Me.ContextMenuStripLpf
         Me.LabelLpf.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LabelLpf.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(102, Byte), Integer), CType(CType(51, Byte), Integer))
         Me.LabelLpf.Location = New System.Drawing.Point(4, 4)
@@ -1794,7 +1794,7 @@ Partial Class MainForm
         Me.PanelVfoControlSub.Controls.Add(Me.LabelDispDelayTimeSub)
         Me.PanelVfoControlSub.Controls.Add(Me.LabelDispPriorityReceiveSub)
         Me.PanelVfoControlSub.Controls.Add(Me.LabelDispCwSub)
-        Me.PanelVfoControlSub.Controls.Add(Me.PanelSelectDbEmphasisSub)
+        Me.PanelVfoControlSub.Controls.Add(Me.PanelSelectDeEmphasisSub)
         Me.PanelVfoControlSub.Controls.Add(Me.LabelDispVfoIfbwMsgSub)
         Me.PanelVfoControlSub.Controls.Add(Me.LabelDispVfoAgcMsgSub)
         Me.PanelVfoControlSub.Controls.Add(Me.PanelSelectIfbwSub)
@@ -1862,13 +1862,13 @@ Partial Class MainForm
         Me.LabelDispCwSub.TabIndex = 137
         Me.LabelDispCwSub.Text = "CW-PITCH"
         '
-        'PanelSelectDbEmphasisSub
+        'PanelSelectDeEmphasisSub
         '
-        Me.PanelSelectDbEmphasisSub.Controls.Add(Me.LabelDeEmphasisSub)
-        Me.PanelSelectDbEmphasisSub.Location = New System.Drawing.Point(248, 0)
-        Me.PanelSelectDbEmphasisSub.Name = "PanelSelectDbEmphasisSub"
-        Me.PanelSelectDbEmphasisSub.Size = New System.Drawing.Size(49, 27)
-        Me.PanelSelectDbEmphasisSub.TabIndex = 128
+        Me.PanelSelectDeEmphasisSub.Controls.Add(Me.LabelDeEmphasisSub)
+        Me.PanelSelectDeEmphasisSub.Location = New System.Drawing.Point(248, 0)
+        Me.PanelSelectDeEmphasisSub.Name = "PanelSelectDeEmphasisSub"
+        Me.PanelSelectDeEmphasisSub.Size = New System.Drawing.Size(49, 27)
+        Me.PanelSelectDeEmphasisSub.TabIndex = 128
         '
         'LabelDeEmphasisSub
         '
@@ -2262,7 +2262,7 @@ Partial Class MainForm
         Me.PanelVol.Controls.Add(Me.PanelSqueMode)
         Me.PanelVol.Controls.Add(Me.PictureDialSque)
         Me.PanelVol.Controls.Add(Me.PictureDialVol)
-        Me.PanelVol.Controls.Add(Me.ComboSqelLevel)
+        Me.PanelVol.Controls.Add(Me.ComboSqueLevel)
         Me.PanelVol.Enabled = False
         Me.PanelVol.Location = New System.Drawing.Point(401, 43)
         Me.PanelVol.Name = "PanelVol"
@@ -2344,17 +2344,17 @@ Partial Class MainForm
         Me.PictureDialVol.TabIndex = 25
         Me.PictureDialVol.TabStop = False
         '
-        'ComboSqelLevel
+        'ComboSqueLevel
         '
-        Me.ComboSqelLevel.BackColor = System.Drawing.Color.Gray
-        Me.ComboSqelLevel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ComboSqelLevel.ForeColor = System.Drawing.Color.White
-        Me.ComboSqelLevel.FormattingEnabled = True
-        Me.ComboSqelLevel.Location = New System.Drawing.Point(121, 26)
-        Me.ComboSqelLevel.Name = "ComboSqelLevel"
-        Me.ComboSqelLevel.Size = New System.Drawing.Size(58, 24)
-        Me.ComboSqelLevel.TabIndex = 1
-        Me.ComboSqelLevel.TabStop = False
+        Me.ComboSqueLevel.BackColor = System.Drawing.Color.Gray
+        Me.ComboSqueLevel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ComboSqueLevel.ForeColor = System.Drawing.Color.White
+        Me.ComboSqueLevel.FormattingEnabled = True
+        Me.ComboSqueLevel.Location = New System.Drawing.Point(121, 26)
+        Me.ComboSqueLevel.Name = "ComboSqueLevel"
+        Me.ComboSqueLevel.Size = New System.Drawing.Size(58, 24)
+        Me.ComboSqueLevel.TabIndex = 1
+        Me.ComboSqueLevel.TabStop = False
         '
         'LabelbaseMsg6
         '
@@ -2675,13 +2675,13 @@ Partial Class MainForm
         '
         Me.TimerSearching.Interval = 500
         '
-        'LabelPewer
+        'LabelPower
         '
-        Me.LabelPewer.BackColor = System.Drawing.Color.Blue
-        Me.LabelPewer.Location = New System.Drawing.Point(408, 21)
-        Me.LabelPewer.Name = "LabelPewer"
-        Me.LabelPewer.Size = New System.Drawing.Size(18, 11)
-        Me.LabelPewer.TabIndex = 109
+        Me.LabelPower.BackColor = System.Drawing.Color.Blue
+        Me.LabelPower.Location = New System.Drawing.Point(408, 21)
+        Me.LabelPower.Name = "LabelPower"
+        Me.LabelPower.Size = New System.Drawing.Size(18, 11)
+        Me.LabelPower.TabIndex = 109
         '
         'LabelMove
         '
@@ -2744,7 +2744,7 @@ Partial Class MainForm
         Me.Controls.Add(Me.LabelInLm)
         Me.Controls.Add(Me.LabelProgVer)
         Me.Controls.Add(Me.LinkLabelVer)
-        Me.Controls.Add(Me.LabelPewer)
+        Me.Controls.Add(Me.LabelPower)
         Me.Controls.Add(Me.LabelBankMsg)
         Me.Controls.Add(Me.LabelbaseMsg6)
         Me.Controls.Add(Me.LabelbaseMsg5)
@@ -2792,8 +2792,8 @@ Partial Class MainForm
         Me.PanelSelectCw.ResumeLayout(False)
         Me.PanelSelectCw.PerformLayout()
         Me.ContextMenuStripCw.ResumeLayout(False)
-        Me.PanelSelectDbEmphasis.ResumeLayout(False)
-        Me.PanelSelectDbEmphasis.PerformLayout()
+        Me.PanelSelectDeEmphasis.ResumeLayout(False)
+        Me.PanelSelectDeEmphasis.PerformLayout()
         Me.ContextMenuStripDeEmphasis.ResumeLayout(False)
         Me.ContextMenuStripIfbw.ResumeLayout(False)
         Me.ContextMenuStripAgc.ResumeLayout(False)
@@ -2802,7 +2802,7 @@ Partial Class MainForm
         Me.ContextMenuStripHpf.ResumeLayout(False)
         Me.PanelSelectHpf.ResumeLayout(False)
         Me.PanelSelectHpf.PerformLayout()
-        Me.ContextMenuStripLfp.ResumeLayout(False)
+        Me.ContextMenuStripLpf.ResumeLayout(False)
         Me.PanelSelectLpf.ResumeLayout(False)
         Me.PanelSelectLpf.PerformLayout()
         Me.PanelSelectAgc.ResumeLayout(False)
@@ -2811,8 +2811,8 @@ Partial Class MainForm
         Me.PanelVfoControlSub.PerformLayout()
         Me.PanelSelectCwSub.ResumeLayout(False)
         Me.PanelSelectCwSub.PerformLayout()
-        Me.PanelSelectDbEmphasisSub.ResumeLayout(False)
-        Me.PanelSelectDbEmphasisSub.PerformLayout()
+        Me.PanelSelectDeEmphasisSub.ResumeLayout(False)
+        Me.PanelSelectDeEmphasisSub.PerformLayout()
         Me.PanelSelectIfbwSub.ResumeLayout(False)
         Me.PanelSelectIfbwSub.PerformLayout()
         Me.PanelSelectHpfSub.ResumeLayout(False)

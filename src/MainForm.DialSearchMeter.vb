@@ -185,7 +185,7 @@ Partial Public Class MainForm
                         TimerDial.Enabled = False
                     End If
                 Case 2
-                    If dialSpuePointUpDownCalc() Then
+                    If dialSquePointUpDownCalc() Then
                         squePointCalc()
                         TimerDialSqueDraw.Enabled = True
                     Else
@@ -248,7 +248,7 @@ Partial Public Class MainForm
                 func35GRComDataSet("", 1003)
                 textFocusSet()
             Case Else
-                pComSeartch = True
+                pComSearch = True
                 funcSeDataSet(pGrBankNo)
                 funcViewBankDisp(pGrBankNo)
                 funcVfoModeDataSet()
@@ -479,7 +479,7 @@ Partial Public Class MainForm
         End If
         buttonFlag = True
         baseButtonFlag = True
-        pComSeartch = False
+        pComSearch = False
         If sComMemChRcv Then
             ' During a memory-channel read, the read position is moved up to the write position,
             ' so queued requests that have not been read are passed over.
@@ -552,7 +552,7 @@ L0:
             ' The receiver is polled only while no key or dial send is pending (flag 1003) and no
             ' bank search is running. While busy, the count is held at 3, so the first poll after
             ' becoming idle comes four ticks later.
-            If keyInputFlag = 1003 And Not pComSeartch Then
+            If keyInputFlag = 1003 And Not pComSearch Then
                 If pCommLmCnt <= 0 Then
                     If pGrAttAuto = 0 Then
                         commSendLm0("LM0")

@@ -15,7 +15,7 @@ Partial Public Class MainForm
 
             ' Nothing is sent while the port is closed or a search is running; the click then only
             ' restores focus.
-            If pComOpen = True And pComSeartch = False Then
+            If pComOpen = True And pComSearch = False Then
 
                 Dim ToolStripItem As ToolStripMenuItem
                 Dim FreqString As Short
@@ -61,7 +61,7 @@ Partial Public Class MainForm
             pDebug1 = False
             pDebug2 = False
 
-            If pComOpen = True And pComSeartch = False Then
+            If pComOpen = True And pComSearch = False Then
 
                 ' Values run from 0 to 3. A value of 3 or more wraps to 0, e.g. 1 becomes 2 and 3
                 ' becomes 0.
@@ -107,11 +107,11 @@ Partial Public Class MainForm
         End Try
 
     End Sub
-    Private Sub ContextMenuStripLfp_ItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles ContextMenuStripLfp.ItemClicked
+    Private Sub ContextMenuStripLpf_ItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles ContextMenuStripLpf.ItemClicked
 
         Try
 
-            If pComOpen = True And pComSeartch = False Then
+            If pComOpen = True And pComSearch = False Then
 
                 Dim ToolStripItem As ToolStripMenuItem
                 Dim FreqString As Short
@@ -145,7 +145,7 @@ Partial Public Class MainForm
             pDebug1 = False
             pDebug2 = False
 
-            If pComOpen = True And pComSeartch = False Then
+            If pComOpen = True And pComSearch = False Then
 
                 ' Same 0 to 3 range as the high-pass filter. A value of 3 or more wraps to 0.
                 If pGrLpf >= 3 Then
@@ -191,7 +191,7 @@ Partial Public Class MainForm
 
         Try
 
-            If pComOpen = True And pComSeartch = False Then
+            If pComOpen = True And pComSearch = False Then
 
                 Dim ToolStripItem As ToolStripMenuItem
                 Dim FreqString As Short
@@ -225,7 +225,7 @@ Partial Public Class MainForm
             pDebug1 = False
             pDebug2 = False
 
-            If pComOpen = True And pComSeartch = False Then
+            If pComOpen = True And pComSearch = False Then
 
                 ' De-emphasis runs from 0 to 4, one step more than the filters. A value of 4 or
                 ' more wraps to 0.
@@ -272,7 +272,7 @@ Partial Public Class MainForm
 
         Try
 
-            If pComOpen = True And pComSeartch = False Then
+            If pComOpen = True And pComSearch = False Then
 
                 Dim ToolStripItem As ToolStripMenuItem
                 Dim FreqString As Short
@@ -313,7 +313,7 @@ Partial Public Class MainForm
             pDebug1 = False
             pDebug2 = False
 
-            If pComOpen = True And pComSeartch = False Then
+            If pComOpen = True And pComSearch = False Then
 
                 ' In mode 0 the cycle toggles between 1 and 3 only, and any current value other
                 ' than 1 becomes 1. In other modes it runs 0, 1, 2, 3, then back to 0.
@@ -373,7 +373,7 @@ Partial Public Class MainForm
             pDebug1 = False
             pDebug2 = False
 
-            If pComOpen = True And pComSeartch = False Then
+            If pComOpen = True And pComSearch = False Then
 
                 pGrDelayTime = CShort(ComboDelayTime.SelectedIndex)
 
@@ -423,7 +423,7 @@ Partial Public Class MainForm
             pDebug1 = False
             pDebug2 = False
 
-            If pComOpen = True And pComSeartch = False Then
+            If pComOpen = True And pComSearch = False Then
                 ' Sends only on an actual change, so requesting the current state again is
                 ' ignored.
                 If pGrPpOnOff <> wPpOnOff Then
@@ -464,7 +464,7 @@ Partial Public Class MainForm
     End Sub
     Private Sub ContextMenuStripCw_ItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles ContextMenuStripCw.ItemClicked
         Try
-            If pComOpen = True And pComSeartch = False Then
+            If pComOpen = True And pComSearch = False Then
 
                 Dim ToolStripItem As ToolStripMenuItem
                 Dim FreqString As Short
@@ -496,7 +496,7 @@ Partial Public Class MainForm
             pDebug1 = False
             pDebug2 = False
 
-            If pComOpen = True And pComSeartch = False Then
+            If pComOpen = True And pComSearch = False Then
 
                 ' CW runs from 0 to 7. A value of 7 or more wraps to 0, e.g. 6 becomes 7 and 7
                 ' becomes 0.
@@ -555,7 +555,7 @@ Partial Public Class MainForm
                     ' still leaves parameter mode.
                     wfreq = Trim(TextCommand.Text)
                     If wfreq <> "" Then
-                        If funcCommndSend(wfreq) = False Then
+                        If funcCommandSend(wfreq) = False Then
                             errDisp("送信不可能なコマンドです")
                         End If
                     End If

@@ -8,7 +8,7 @@ Partial Class MainForm
     Friend WithEvents PanelSelectLpf As System.Windows.Forms.Panel
     Public WithEvents LabelLpf As System.Windows.Forms.Label
     Friend WithEvents LabelDispVfoLpfMsg As System.Windows.Forms.Label
-    Friend WithEvents PanelSelectDbEmphasis As System.Windows.Forms.Panel
+    Friend WithEvents PanelSelectDeEmphasis As System.Windows.Forms.Panel
     Public WithEvents LabelDeEmphasis As System.Windows.Forms.Label
     Friend WithEvents LabelDispVfoDeEmphasisMsg As System.Windows.Forms.Label
     Friend WithEvents PanelSelectAgc As System.Windows.Forms.Panel

@@ -72,10 +72,10 @@ Partial Public Class MainForm
         Me.Top = CInt(8)
 
         'Lineview
-        func35GRIntialDate()
+        func35GRInitialDate()
         funcAllFolderset()
         '初期処理
-        func35GRIntial()
+        func35GRInitial()
         '初期値ロード
         initEditDataGet()
 
@@ -97,7 +97,7 @@ Partial Public Class MainForm
 
         'スケルチ
         For cnt = 0 To 255
-            ComboSqelLevel.Items.Add(CStr(CInt(cnt)))
+            ComboSqueLevel.Items.Add(CStr(CInt(cnt)))
         Next
 
         'DELAY TIM
@@ -106,7 +106,7 @@ Partial Public Class MainForm
             ComboDelayTime.Items.Add((cnt / 10).ToString("0.0"))
         Next
 
-        ComboSqelLevel.SelectedIndex = pGrSqueLevelVal
+        ComboSqueLevel.SelectedIndex = pGrSqueLevelVal
 errPoint:
         'チェック・スタート
         TimerOpen.Enabled = True
@@ -309,7 +309,7 @@ errMove:
         pFormVFOMode.TimerOpen.Enabled = True
 
         'COMオープン
-        func35GRComIntial()
+        func35GRComInitial()
 
         'COMオープン表示
         comOpenCloseDispControl()
@@ -351,7 +351,7 @@ errPoint:
 
     End Sub
 
-    Private Function commStratControl() As Boolean
+    Private Function commStartControl() As Boolean
         Dim commMode As Long
 
         Try

@@ -34,7 +34,7 @@ Partial Class MainForm
 	Friend WithEvents PictureSignalMater As System.Windows.Forms.PictureBox
 	Friend WithEvents LabelbaseMsg5 As System.Windows.Forms.Label
 	Friend WithEvents LabelbaseMsg6 As System.Windows.Forms.Label
-	Friend WithEvents ComboSqelLevel As System.Windows.Forms.ComboBox
+	Friend WithEvents ComboSqueLevel As System.Windows.Forms.ComboBox
 	Friend WithEvents PictureDialVol As System.Windows.Forms.PictureBox
 	Friend WithEvents PictureDialSque As System.Windows.Forms.PictureBox
 	Friend WithEvents TimerSignalMater As System.Windows.Forms.Timer

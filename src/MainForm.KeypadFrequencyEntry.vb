@@ -9,7 +9,7 @@ Partial Public Class MainForm
         Try
             If normalDataSet(rcvData) Then
                 '通信・サーチの判断
-                If pComSeartch Then
+                If pComSearch Then
                     System.Threading.Thread.Sleep(2)
                     ' The attenuator setting picks the request form: pGrAttAuto = 0 sends "KU
                     ' LM0", any other value sends "KU AT LM0".
@@ -108,7 +108,7 @@ Partial Public Class MainForm
         TimerComErr.Enabled = False
         LabelComMoni.Visible = False
         ErrorControl.errDisp("通信エラーが発生しました" & vbCrLf & "システムの確認を行ってください")
-        pComSeartch = False
+        pComSearch = False
         funcComCloseMain()
         funcVFODispClear()
     End Sub
@@ -399,19 +399,19 @@ Partial Public Class MainForm
     End Sub
 
     '音量スケルチコンボボックス制御
-    Private Sub ComboSqelLevel_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboSqelLevel.SelectedIndexChanged
+    Private Sub ComboSqueLevel_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboSqueLevel.SelectedIndexChanged
         Try
             ' Noise mode (pGrSqueMode 0) and level mode keep separate stored values. The combo box
             ' always shows the value of the active mode.
             If TimerDial.Enabled Or buttonFlag Or baseButtonFlag Then
                 If pGrSqueMode = 0 Then
-                    If ComboSqelLevel.SelectedIndex <> pGrSqueNoiseVal Then
-                        ComboSqelLevel.SelectedIndex = pGrSqueNoiseVal
+                    If ComboSqueLevel.SelectedIndex <> pGrSqueNoiseVal Then
+                        ComboSqueLevel.SelectedIndex = pGrSqueNoiseVal
                         textFocusSet()
                     End If
                 Else
-                    If ComboSqelLevel.SelectedIndex <> pGrSqueLevelVal Then
-                        ComboSqelLevel.SelectedIndex = pGrSqueLevelVal
+                    If ComboSqueLevel.SelectedIndex <> pGrSqueLevelVal Then
+                        ComboSqueLevel.SelectedIndex = pGrSqueLevelVal
                         textFocusSet()
                     End If
                 End If
@@ -419,16 +419,16 @@ Partial Public Class MainForm
                 buttonFlag = True
                 baseButtonFlag = True
                 If pGrSqueMode = 0 Then
-                    If ComboSqelLevel.SelectedIndex <> pGrSqueNoiseVal Then
-                        pGrSqueNoiseVal = CShort(ComboSqelLevel.SelectedIndex)
+                    If ComboSqueLevel.SelectedIndex <> pGrSqueNoiseVal Then
+                        pGrSqueNoiseVal = CShort(ComboSqueLevel.SelectedIndex)
                         opeLogOut("SQU N" & pGrSqueNoiseVal.ToString & ":sel")
                         grSqueNoiseSendSet()
                         squePointCalc()
                         TimerDialSqueDraw.Enabled = True
                     End If
                 Else
-                    If ComboSqelLevel.SelectedIndex <> pGrSqueLevelVal Then
-                        pGrSqueLevelVal = CShort(ComboSqelLevel.SelectedIndex)
+                    If ComboSqueLevel.SelectedIndex <> pGrSqueLevelVal Then
+                        pGrSqueLevelVal = CShort(ComboSqueLevel.SelectedIndex)
                         opeLogOut("SQU L" & pGrSqueLevelVal.ToString & ":sel")
                         grSqueLevelSendSet()
                         squePointCalc()
@@ -454,7 +454,7 @@ Partial Public Class MainForm
                 ' then finds the index equal to the stored value of the new mode, so it sends
                 ' nothing.
                 pGrSqueMode = 0
-                ComboSqelLevel.SelectedIndex = pGrSqueNoiseVal
+                ComboSqueLevel.SelectedIndex = pGrSqueNoiseVal
                 ButtonSqueModeNoise.BackColor = pSelectColorOn
                 ButtonSqueModeLevel.BackColor = pSelectColorOff
                 squePointCalc()
@@ -473,7 +473,7 @@ Partial Public Class MainForm
             If TimerDial.Enabled Or buttonFlag Or baseButtonFlag Then Exit Sub
             If pGrSqueMode <> 1 Then
                 pGrSqueMode = 1
-                ComboSqelLevel.SelectedIndex = pGrSqueLevelVal
+                ComboSqueLevel.SelectedIndex = pGrSqueLevelVal
                 ButtonSqueModeNoise.BackColor = pSelectColorOff
                 ButtonSqueModeLevel.BackColor = pSelectColorOn
                 squePointCalc()
@@ -496,7 +496,7 @@ Partial Public Class MainForm
                 func35GRComDataSet("LS-" & pGrSqueLevelVal.ToString, 0)
             End If
             ' The second call, with 1003, is queued only when no search is running.
-            If pComSeartch = False Then
+            If pComSearch = False Then
                 func35GRComDataSet("", 1003)
             End If
 

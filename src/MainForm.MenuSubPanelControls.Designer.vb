@@ -1,7 +1,7 @@
 Partial Class MainForm
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents ContextMenuStripLfp As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ContextMenuStripLpf As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents ToolStripMenuItemLpf0 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItemLpf1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItemLpf2 As System.Windows.Forms.ToolStripMenuItem
@@ -23,7 +23,7 @@ Partial Class MainForm
     Friend WithEvents PanelStepMain As System.Windows.Forms.Panel
     Friend WithEvents PanelVfoControlMain As System.Windows.Forms.Panel
     Friend WithEvents PanelVfoControlSub As System.Windows.Forms.Panel
-    Friend WithEvents PanelSelectDbEmphasisSub As System.Windows.Forms.Panel
+    Friend WithEvents PanelSelectDeEmphasisSub As System.Windows.Forms.Panel
     Public WithEvents LabelDeEmphasisSub As System.Windows.Forms.Label
     Friend WithEvents LabelDispVfoIfbwMsgSub As System.Windows.Forms.Label
     Friend WithEvents LabelDispVfoAgcMsgSub As System.Windows.Forms.Label
@@ -43,7 +43,7 @@ Partial Class MainForm
     Friend WithEvents PanelVfoModeSub As System.Windows.Forms.Panel
     Public WithEvents LabelVFOSub As System.Windows.Forms.Label
     Friend WithEvents LabelDispVfoMsgSub As System.Windows.Forms.Label
-    Friend WithEvents LabelPewer As System.Windows.Forms.Label
+    Friend WithEvents LabelPower As System.Windows.Forms.Label
     Friend WithEvents ContextMenuSpace As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents LabelMove As System.Windows.Forms.Label
     Friend WithEvents TimerMove As System.Windows.Forms.Timer

@@ -74,7 +74,7 @@ Partial Public Class MainForm
         Catch ex As System.Exception
         End Try
     End Sub
-    Private Sub LabelPewer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelPewer.Click                      '2011/09/21
+    Private Sub LabelPower_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelPower.Click                      '2011/09/21
         Try
             funcComOpenClose()
         Catch ex As System.Exception
@@ -101,7 +101,7 @@ Partial Public Class MainForm
                 ' Closing only goes ahead when funcInputCheck passes. The guard flags are released
                 ' either way.
                 If (funcInputCheck()) Then
-                    pComSeartch = False
+                    pComSearch = False
                     funcComCloseMain()
                     funcVFODispClear()
                 End If
@@ -128,7 +128,7 @@ Partial Public Class MainForm
             ' Keeps trying until the port opens. Each failure asks whether to choose a port.
             ' Declining, or choosing none, closes the main form.
             Do While True
-                If commStratControl() Then
+                If commStartControl() Then
                     Exit Do
                 End If
                 If errSelectDisp("ＣＯＭポートがオープンできません" & Chr(&HD) & Chr(&HA) & "ＣＯＭポートを選択しますか") Then
@@ -443,7 +443,7 @@ Partial Public Class MainForm
                     End If
                 End If
             End If
-            dialSpuePointUpDownCalc()
+            dialSquePointUpDownCalc()
             squePointCalc()
             TimerDialSqueDraw.Enabled = True
             TimerDial.Enabled = True
@@ -559,15 +559,15 @@ Partial Public Class MainForm
             Exit Function
         End If
     End Function
-    Private Function dialSpuePointUpDownCalc() As Boolean
-        If ComboSqelLevel.Enabled And ComboSqelLevel.Visible Then
+    Private Function dialSquePointUpDownCalc() As Boolean
+        If ComboSqueLevel.Enabled And ComboSqueLevel.Visible Then
             If pGrSqueMode = 0 Then
                 If pDialUpDown >= 1 Then
                     If pGrSqueNoiseVal >= 255 Then
                         Exit Function
                     End If
                     pGrSqueNoiseVal = pGrSqueNoiseVal + pDialUpDown
-                    ComboSqelLevel.SelectedIndex = pGrSqueNoiseVal
+                    ComboSqueLevel.SelectedIndex = pGrSqueNoiseVal
 
                 ElseIf pDialUpDown <= -1 Then
 
@@ -575,7 +575,7 @@ Partial Public Class MainForm
                         Exit Function
                     End If
                     pGrSqueNoiseVal = pGrSqueNoiseVal + pDialUpDown
-                    ComboSqelLevel.SelectedIndex = pGrSqueNoiseVal
+                    ComboSqueLevel.SelectedIndex = pGrSqueNoiseVal
                 Else
                     Exit Function
                 End If
@@ -585,18 +585,18 @@ Partial Public Class MainForm
                         Exit Function
                     End If
                     pGrSqueLevelVal = pGrSqueLevelVal + pDialUpDown
-                    ComboSqelLevel.SelectedIndex = pGrSqueLevelVal
+                    ComboSqueLevel.SelectedIndex = pGrSqueLevelVal
                 ElseIf pDialUpDown <= -1 Then
                     If pGrSqueLevelVal <= 0 Then
                         Exit Function
                     End If
                     pGrSqueLevelVal = pGrSqueLevelVal + pDialUpDown
-                    ComboSqelLevel.SelectedIndex = pGrSqueLevelVal
+                    ComboSqueLevel.SelectedIndex = pGrSqueLevelVal
                 Else
                     Exit Function
                 End If
             End If
-            dialSpuePointUpDownCalc = True
+            dialSquePointUpDownCalc = True
         End If
     End Function
 #End Region
@@ -612,7 +612,7 @@ Partial Public Class MainForm
             ' While searching, or while keyInputFlag is below 1003, the command goes out at once.
             ' Otherwise it is queued and followed by an empty entry coded 1003, like the other
             ' queued commands. The value is appended unpadded, as in "AM0".
-            If pComSeartch Or keyInputFlag < 1003 Then                                     '2011/08/02
+            If pComSearch Or keyInputFlag < 1003 Then                                     '2011/08/02
                 commSend("AM" & pGrMute)
             Else
                 func35GRComDataSet("AM" & pGrMute, 0)
@@ -624,7 +624,7 @@ Partial Public Class MainForm
     End Sub
     Private Sub grVolSendSet()
         Try
-            If pComSeartch Or keyInputFlag < 1003 Then                                     '2011/08/02
+            If pComSearch Or keyInputFlag < 1003 Then                                     '2011/08/02
                 ' For example, volume 5 is sent as "VL5", not "VL005".
                 commSend("VL" & pGrVol)
             Else
@@ -636,7 +636,7 @@ Partial Public Class MainForm
     End Sub
     Private Sub grSqueNoiseSendSet()
         Try
-            If pComSeartch Or keyInputFlag < 1003 Then                                     '2011/08/02
+            If pComSearch Or keyInputFlag < 1003 Then                                     '2011/08/02
                 commSend("RQ" & pGrSqueNoiseVal)
             Else
                 func35GRComDataSet("RQ" & pGrSqueNoiseVal, 0)
@@ -647,7 +647,7 @@ Partial Public Class MainForm
     End Sub
     Private Sub grSqueLevelSendSet()
         Try
-            If pComSeartch Or keyInputFlag < 1003 Then                                     '2011/08/02
+            If pComSearch Or keyInputFlag < 1003 Then                                     '2011/08/02
                 commSend("LS" & pGrSqueLevelVal)
             Else
                 func35GRComDataSet("LS" & pGrSqueLevelVal, 0)

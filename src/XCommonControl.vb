@@ -21,7 +21,7 @@ Module XCommonControl
 
     '------------------------
     ' Com
-    Public pComSeartch As Boolean = False
+    Public pComSearch As Boolean = False
 
     ' CommonDispControl
     Public pFormVFOModeFlag As Boolean = False
@@ -364,13 +364,13 @@ Module XCommonControl
 
             ' Any exception skips the rest of this sub silently, leaving the later folder and log
             ' paths unset.
-            IniFileControl.dirCurDesktopStr = XSystemChkeck.GetUserDesktop()
-            IniFileControl.dirWindowsSystemStr = XSystemChkeck.GetWindowsSystem()
+            IniFileControl.dirCurDesktopStr = XSystemCheck.GetUserDesktop()
+            IniFileControl.dirWindowsSystemStr = XSystemCheck.GetWindowsSystem()
             ' This is the process working directory, which depends on how the program was started.
             IniFileControl.dirProgStr = System.IO.Directory.GetCurrentDirectory
 
             ' AllUsersActive Data 
-            IniFileControl.dirProgDataStr = XSystemChkeck.GetAllUsersData()
+            IniFileControl.dirProgDataStr = XSystemCheck.GetAllUsersData()
             'ProgData-Folder
             IniFileControl.dirProgDataProgStr = IniFileControl.dirProgDataStr + "\X35GR"
             ' The X35GR folder is created before the set and log folders inside it.
@@ -394,12 +394,12 @@ Module XCommonControl
             IniFileControl.dirComLogFileOld2Str = IniFileControl.dirLogStr + "\ComLogOld2.txt"
 
             ' del
-            fileDelet((IniFileControl.dirLogFileOld2Str))
+            fileDelete((IniFileControl.dirLogFileOld2Str))
             ' Both log sets rotate in this order: remove Old2, move Old1 to Old2, then move the
             ' current log to Old1. Rename fails when the target exists, so the delete must come
-            ' first. The double parentheses pass a copy, so fileDelet's ByRef clearing does not
+            ' first. The double parentheses pass a copy, so fileDelete's ByRef clearing does not
             ' blank the stored path.
-            fileDelet((IniFileControl.dirComLogFileOld2Str))
+            fileDelete((IniFileControl.dirComLogFileOld2Str))
 
             ' rename
             fileRename(IniFileControl.dirLogFileOld1Str, IniFileControl.dirLogFileOld2Str)
@@ -416,7 +416,7 @@ Module XCommonControl
 
     End Sub
     ' intial
-    Public Sub func35GRIntial()
+    Public Sub func35GRInitial()
 
         '---------------------------
         ' On/Off
@@ -518,7 +518,7 @@ Module XCommonControl
         '---------------------------------------------------------------------------
         ' bank
         For i = 0 To CGrBankMax
-            funcBankClaer(i)
+            funcBankClear(i)
         Next
         '---------------------------------------------------------------------------
         ' No band
@@ -627,7 +627,7 @@ Module XCommonControl
 
     End Sub
     ' bank clear
-    Public Sub funcBankClaer(ByVal bank As Integer)
+    Public Sub funcBankClear(ByVal bank As Integer)
 
         '----------------
         With pGrBank(bank)
@@ -665,7 +665,7 @@ Module XCommonControl
     End Sub
 
     '-----------------------------------------------------------------------
-    Public Sub func35GRComIntial()
+    Public Sub func35GRComInitial()
 
         Try
             'RECE
@@ -809,11 +809,11 @@ Module XCommonControl
 
         Try    'pwr
             If pComOpen = True Then
-                MainForm.LabelPewer.BackColor = pSelectColorOn
+                MainForm.LabelPower.BackColor = pSelectColorOn
                 OpenFlag = True
                 CloseFlag = False
             Else
-                MainForm.LabelPewer.BackColor = Color.FromArgb(0, 0, &HC0)
+                MainForm.LabelPower.BackColor = Color.FromArgb(0, 0, &HC0)
                 OpenFlag = False
                 CloseFlag = True
             End If
@@ -915,7 +915,7 @@ Module XCommonControl
         End Try
     End Function
 
-    Public Function fileDelet(ByRef fileName As String) As Boolean
+    Public Function fileDelete(ByRef fileName As String) As Boolean
 
         Dim flag As Boolean
 
@@ -926,7 +926,7 @@ Module XCommonControl
             flag = False
         End Try
 
-        fileDelet = flag
+        fileDelete = flag
         ' This clears the caller's variable whenever it is passed as a plain variable rather than
         ' as an expression.
         fileName = ""

@@ -52,7 +52,7 @@ Module XCommonDispControl
     Public pDispSCANIn As String = ""           'CDispのSCANモード入力表示一時変数
 
     'CDispの初期化
-    Public Sub func35GRIntialDate()
+    Public Sub func35GRInitialDate()
 
         '表示色設定
         pSelectColorOn = System.Drawing.Color.FromArgb(&HFF, &H66, &H33)
@@ -234,12 +234,12 @@ Module XCommonDispControl
     End Sub
 
     'deEmphasisDataの表示
-    Public Sub deEmphasisDataDisp(ByVal dbEmphasisData As Short)
+    Public Sub deEmphasisDataDisp(ByVal deEmphasisData As Short)
         Dim er As Exception
 
         Try
-            pGrDeEmphasis = dbEmphasisData
-            pFormVFOMode.ComboDeEmphasis.SelectedIndex = dbEmphasisData
+            pGrDeEmphasis = deEmphasisData
+            pFormVFOMode.ComboDeEmphasis.SelectedIndex = deEmphasisData
         Catch er
         End Try
     End Sub

@@ -165,7 +165,7 @@ e_Exit:
                 ElseIf cmdVal = "AU" Then
                     Call auDataSet(dataStr)
                 ElseIf cmdVal = "BW" Then
-                    Call ibfwDataSet(dataStr)
+                    Call ifbwDataSet(dataStr)
                 End If
             End If
         Catch ex As Exception
@@ -313,7 +313,7 @@ e_Exit:
                             bnkRead = True
                         Else
                             If onStr = "---" Then
-                                Call funcBankClaer(bnk)
+                                Call funcBankClear(bnk)
                                 pGrBank(bnk).flag = 0
                                 pGrBank(bnk).flag = 0
                             Else
@@ -332,7 +332,7 @@ e_Exit:
             If onStr <> "" And bnkRead Then
                 pGrBank(bnk).flag = 1
                 If onStr = "---" Then
-                    Call funcBankClaer(bnk)
+                    Call funcBankClear(bnk)
                     pGrBank(bnk).flag = 0
                 Else
                     Call funcSrRcvDataSet(bnk, onStr)
@@ -401,7 +401,7 @@ e_Exit:
                     Call bankLpfDataSet(bank, dataStr)
                 ElseIf cmdVal = "EN" Then
                     '   EN n
-                    Call bankDbEmphasisDataSet(bank, dataStr)
+                    Call bankDeEmphasisDataSet(bank, dataStr)
                 ElseIf cmdVal = "AC" Then
                     '   AC n
                     Call bankAccDataSet(bank, dataStr)
@@ -526,7 +526,7 @@ e_Exit:
     End Sub
 
     '   Screen update the bank deemphasis
-    Public Sub bankDbEmphasisDataSet(ByVal bank As Integer, ByVal dataStr As String)
+    Public Sub bankDeEmphasisDataSet(ByVal bank As Integer, ByVal dataStr As String)
         Dim dataVal As Integer
 
         Try
@@ -579,7 +579,7 @@ e_Exit:
             '   Noise level Set
             If pGrSqueMode = 0 Then
                 ' The value has been capped to 0..255 and is used directly as the combo index.
-                MainForm.ComboSqelLevel.SelectedIndex = pGrSqueNoiseVal
+                MainForm.ComboSqueLevel.SelectedIndex = pGrSqueNoiseVal
             End If
         Catch ex As Exception
 
@@ -624,7 +624,7 @@ e_Exit:
             ' The level is shown in the combo only in level mode. Noise values are shown only in
             ' noise mode, by squeNoiseDataSet.
             If pGrSqueMode <> 0 Then
-                MainForm.ComboSqelLevel.SelectedIndex = pGrSqueLevelVal
+                MainForm.ComboSqueLevel.SelectedIndex = pGrSqueLevelVal
             End If
         Catch ex As Exception
 
@@ -666,7 +666,7 @@ e_Exit:
     End Sub
 
     '   BFBW Data Set
-    Public Sub ibfwDataSet(ByVal rcvData As String)
+    Public Sub ifbwDataSet(ByVal rcvData As String)
         Try
             If rcvData.Length >= 3 Then
                 pGrIfbw = CShort(Mid$(rcvData, 3, 3))
@@ -717,7 +717,7 @@ e_Exit:
     End Sub
 
     '   Deemphasis Data Set
-    Public Sub dbEmphasisDataSet(ByVal rcvData As String)
+    Public Sub deEmphasisDataSet(ByVal rcvData As String)
         Try
             If rcvData.Length >= 3 Then
                 pGrDeEmphasis = CShort(Mid$(rcvData, 3, 3))

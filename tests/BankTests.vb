@@ -190,7 +190,7 @@ Public Class BankTests
                   PowerOn(main)
                   If pGrSqueMode <> 1 Then main.ButtonSqueModeLevel.PerformClick()
                   WaitIdle()
-                  main.ComboSqelLevel.SelectedIndex = 0
+                  main.ComboSqueLevel.SelectedIndex = 0
                   WaitIdle()
                   Dim w As FormSearchBank = OpenBankWindow(main)
                   SelectBank(w, 8)
@@ -200,7 +200,7 @@ Public Class BankTests
                   Fire(w.RadioBankAttAuto, "OnClick", EventArgs.Empty)
                   main.ButtonBankStart.PerformClick()
                   WaitFor(Function() main.LabelVfoFreq.Text = "144.980000" And main.ButtonBankUP.Enabled)
-                  Assert.True(pComSeartch)
+                  Assert.True(pComSearch)
                   Assert.Contains("S:SS08", ComLog())
                   Assert.NotEqual("", main.LabelLmLevel.Text)
                   main.ButtonBankUP.PerformClick()
@@ -210,7 +210,7 @@ Public Class BankTests
                   Assert.Contains("S:KD AT", ComLog())
                   main.ButtonStop.PerformClick()
                   WaitIdle()
-                  Assert.False(pComSeartch)
+                  Assert.False(pComSearch)
                   Assert.True(main.PanelVfoMode.Visible And main.ButtonBankStart.Visible)
                   Assert.False(main.PanelBankMode.Visible)
                   Assert.Contains(ComLog(), Function(l) l Like "R:V? RF*")
@@ -233,7 +233,7 @@ Public Class BankTests
                   End Using
                   EnterText(w.TextBankHFreq, "60")
                   Assert.Contains("ＥＮＤ［ＭＨｚ］がＳＴＡＲＴ［ＭＨｚ］＋ＳＴＥＰ［ｋＨｚ］", messages.Single())
-                  Assert.False(pComSeartch)
+                  Assert.False(pComSearch)
                   Assert.DoesNotContain("S:SS09", ComLog())
               End Sub)
     End Sub
@@ -261,7 +261,7 @@ Public Class BankTests
                   Assert.Contains("送信不可能なコマンドです", messages.Single())
                   Assert.True(pComOpen)
                   Assert.DoesNotContain("PW0", ComLog().Last(Function(l) l.StartsWith("S:")))
-                  Assert.False(main.funcCommndSend("PW0"))
+                  Assert.False(main.funcCommandSend("PW0"))
                   Assert.False(pFormVFOMode.openFlag)
               End Sub)
     End Sub

@@ -22,7 +22,7 @@ Public Class LinkTests
                                                 chosen = f.LabelComNo.Text
                                                 f.ButtonOK.PerformClick()
                                             End Sub)
-                  Fire(main.LabelPewer, "OnClick", EventArgs.Empty)
+                  Fire(main.LabelPower, "OnClick", EventArgs.Empty)
                   PowerOn(main)
                   Assert.Contains(listed, Function(l) l.EndsWith("(COM1)"))
                   Assert.Equal("COM1", chosen)
@@ -56,7 +56,7 @@ Public Class LinkTests
                                                 pComEditNo = 0
                                                 f.ButtonOK.PerformClick()
                                             End Sub)
-                  Fire(main.LabelPewer, "OnClick", EventArgs.Empty)
+                  Fire(main.LabelPower, "OnClick", EventArgs.Empty)
                   PowerOn(main)
                   Assert.Contains("ＣＯＭポートがオープンできません", message)
                   Assert.True(reopened)
@@ -188,7 +188,7 @@ Public Class LinkTests
                   Pump(200)
                   Assert.Contains("伝送（受信）エラーが発生しました", message)
                   Assert.True(main.PanelMenu.Visible And main.ButtonComSet.Visible And main.ButtonEND.Visible)
-                  Assert.False(pComSeartch)
+                  Assert.False(pComSearch)
               End Sub)
     End Sub
 
@@ -202,13 +202,13 @@ Public Class LinkTests
                                                  message = f.LabelErrorMsg.Text
                                                  f.ButtonOK2.PerformClick()
                                              End Sub)
-                  pComSeartch = True
+                  pComSearch = True
                   func35GRComDataSet("EX0", CSendACKEND)
                   WaitFor(Function() message IsNot Nothing And Not pComOpen And Not baseButtonFlag, 60)
                   Pump(200)
                   Assert.Contains("通信エラーが発生しました", message)
                   Assert.True(main.PanelMenu.Visible And main.ButtonComSet.Visible And main.ButtonEND.Visible)
-                  Assert.False(pComSeartch)
+                  Assert.False(pComSearch)
               End Sub)
     End Sub
 

@@ -11,7 +11,7 @@ Public Class MainWindowTests
                   PowerOff(main)
                   Assert.True(IO.File.Exists(IniFileControl.dirCurStr & IniFileControl.CXComIFile))
                   Assert.Equal(256, main.ComboVol.Items.Count)
-                  Assert.Equal(256, main.ComboSqelLevel.Items.Count)
+                  Assert.Equal(256, main.ComboSqueLevel.Items.Count)
                   Assert.Equal(100, main.ComboDelayTime.Items.Count)
                   Assert.Equal("3.5", main.ComboDelayTime.Items(35))
                   Assert.True(main.ButtonComSet.Visible And main.ButtonEND.Visible)

@@ -169,7 +169,7 @@ Public Class ReceiverSettingsTests
                       WaitIdle()
                   End If
                   Dim level As Integer = (pGrSqueLevelVal + 7) Mod 200
-                  main.ComboSqelLevel.SelectedIndex = level
+                  main.ComboSqueLevel.SelectedIndex = level
                   WaitSentAndAnswered("LS" & level)
                   WaitIdle()
                   main.ButtonSqueModeNoise.PerformClick()
@@ -177,13 +177,13 @@ Public Class ReceiverSettingsTests
                   WaitIdle()
                   Assert.Equal(pSelectColorOn, main.ButtonSqueModeNoise.BackColor)
                   Dim noise As Integer = (pGrSqueNoiseVal + 5) Mod 200
-                  main.ComboSqelLevel.SelectedIndex = noise
+                  main.ComboSqueLevel.SelectedIndex = noise
                   WaitSentAndAnswered("RQ" & noise)
                   WaitIdle()
                   Fire(main.PictureDialSque, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 26, 26, 0))
                   Fire(main.PictureDialSque, "OnMouseUp", New MouseEventArgs(MouseButtons.Right, 1, 26, 26, 0))
                   WaitSentAndAnswered("RQ" & noise + 1)
-                  Assert.Equal(noise + 1, main.ComboSqelLevel.SelectedIndex)
+                  Assert.Equal(noise + 1, main.ComboSqueLevel.SelectedIndex)
               End Sub)
     End Sub
 
@@ -198,14 +198,14 @@ Public Class ReceiverSettingsTests
                       WaitIdle()
                   End If
                   Dim noise As Integer = If(pGrSqueNoiseVal = 40, 41, 40)
-                  main.ComboSqelLevel.SelectedIndex = noise
+                  main.ComboSqueLevel.SelectedIndex = noise
                   WaitSentAndAnswered("RQ" & noise)
                   PowerOff(main)
                   PowerOn(main)
                   Assert.Equal(0S, pGrMute)
                   Assert.Equal(pDispForeColorOff, main.LabelMute.ForeColor)
                   Assert.Equal(CShort(noise), pGrSqueNoiseVal)
-                  Assert.Equal(noise, main.ComboSqelLevel.SelectedIndex)
+                  Assert.Equal(noise, main.ComboSqueLevel.SelectedIndex)
               End Sub)
     End Sub
 

@@ -50,7 +50,7 @@ Module UiHelper
     Public Sub PowerOn(ByVal main As MainForm)
         If Not pComOpen Then
             pComPort = 0
-            Fire(main.LabelPewer, "OnClick", EventArgs.Empty)
+            Fire(main.LabelPower, "OnClick", EventArgs.Empty)
         End If
         WaitIdle()
     End Sub
@@ -64,7 +64,7 @@ Module UiHelper
     Public Sub PowerOff(ByVal main As MainForm)
         If pComOpen Then
             WaitIdle()
-            Fire(main.LabelPewer, "OnClick", EventArgs.Empty)
+            Fire(main.LabelPower, "OnClick", EventArgs.Empty)
         End If
         WaitFor(Function() Not pComOpen And Not baseButtonFlag)
     End Sub

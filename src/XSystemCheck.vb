@@ -9,7 +9,7 @@ Imports Microsoft.Win32
 Imports Microsoft.Win32.Registry
 #End Region
 
-Module XSystemChkeck
+Module XSystemCheck
 
 #Region "Var defs"
 

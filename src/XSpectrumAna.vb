@@ -2,7 +2,7 @@ Imports System
 Imports Microsoft.VisualBasic
 Imports System.Runtime.InteropServices
 
-Module XSpectramAna
+Module XSpectrumAna
 
     ''' <summary>
     ''' The ANSI entry point is used, so the String arguments are passed as ANSI text.
@@ -14,7 +14,7 @@ Module XSpectramAna
                                   lpProcessAttributes As IntPtr, ByVal _
                                   lpThreadAttributes As IntPtr, ByVal _
                                   bInheritHandles As Integer, ByVal _
-                                  dwCreateionFlags As Integer, ByVal _
+                                  dwCreationFlags As Integer, ByVal _
                                   lpEnvironment As Integer, ByVal _
                                   lpCurrentDirectory As String, ByRef _
                                   lpStartupInfo As STARTUPINFO, ByRef _
@@ -34,7 +34,7 @@ Module XSpectramAna
                                    dwProcessId As Integer) As Integer
 
     ''' <summary>
-    ''' The creation flags below are bit values combined with Or into dwCreateionFlags. Only one of
+    ''' The creation flags below are bit values combined with Or into dwCreationFlags. Only one of
     ''' the *_PRIORITY_CLASS values should be set at a time.
     ''' </summary>
     Public Const LOGON_NETCREDENTIALS_ONLY As Integer = &H2
