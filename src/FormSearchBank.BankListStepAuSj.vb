@@ -173,7 +173,7 @@ Partial Public Class FormSearchBank
             ' Only the selected bank index is passed to this button's calls.
             funcSeDataSet(pSelectSetBank)
 
-            func35GRComDataSet("", 1003)
+            func35GRComDataSet("", CSendKeyAll)
 
             textFocusSet()
         Catch ex As Exception
@@ -204,7 +204,7 @@ Partial Public Class FormSearchBank
     Private Sub funcSearchBankSelect()
         Try
             '誤操作予防
-            If buttonFlag Or baseButtonFlag Or keyInputFlag < 1003 Then
+            If buttonFlag Or baseButtonFlag Or keyInputFlag < CSendKeyAll Then
                 If DataGridViewBank.CurrentCell.RowIndex <> pSelectSetBank Then
                     DataGridViewBank.CurrentCell = DataGridViewBank.Item(0, pSelectSetBank)
                     textFocusSet()

@@ -276,7 +276,7 @@ exitBankAttDispSet:
         ' no input and textFocusSet is called instead.
         If buttonFlag Or _
             baseButtonFlag Or _
-            keyInputFlag < 1003 Then
+            keyInputFlag < CSendKeyAll Then
             textFocusSet()
             Return
         End If
@@ -340,7 +340,7 @@ exitBankAttDispSet:
 
         If buttonFlag Or _
             baseButtonFlag Or _
-            keyInputFlag < 1003 Then
+            keyInputFlag < CSendKeyAll Then
             ' Marking the key handled keeps it from reaching the text box while input is blocked.
             e.Handled = True
             textFocusSet()
@@ -456,7 +456,7 @@ exitBankAttDispSet:
 
         If buttonFlag Or _
             baseButtonFlag Or _
-            keyInputFlag < 1003 Then
+            keyInputFlag < CSendKeyAll Then
             e.Handled = True
             textFocusSet()
             Return
@@ -497,7 +497,7 @@ exitBankAttDispSet:
 
         If buttonFlag Or _
             baseButtonFlag Or _
-            keyInputFlag < 1003 Then
+            keyInputFlag < CSendKeyAll Then
             textFocusSet()
             Return
         End If

@@ -5,7 +5,7 @@ Partial Public Class FormSearchBank
 
         ' Input is refused while either button flag is set or keyInputFlag is below 1003. Focus
         ' goes back to the field of the current mode.
-        If buttonFlag Or baseButtonFlag Or XCommonDispControl.keyInputFlag < 1003 Then
+        If buttonFlag Or baseButtonFlag Or XCommonDispControl.keyInputFlag < CSendKeyAll Then
             e.Handled = True
             textFocusSet()
             Exit Sub
@@ -107,7 +107,7 @@ Partial Public Class FormSearchBank
 
     Private Sub TextBankHFreq_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBankHFreq.KeyPress
 
-        If buttonFlag Or baseButtonFlag Or XCommonDispControl.keyInputFlag < 1003 Then
+        If buttonFlag Or baseButtonFlag Or XCommonDispControl.keyInputFlag < CSendKeyAll Then
             e.Handled = True
             textFocusSet()
             Exit Sub
@@ -139,7 +139,7 @@ Partial Public Class FormSearchBank
 
 
     Private Sub TextBankText_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBankText.Click
-        If buttonFlag Or baseButtonFlag Or XCommonDispControl.keyInputFlag < 1003 Then
+        If buttonFlag Or baseButtonFlag Or XCommonDispControl.keyInputFlag < CSendKeyAll Then
             textFocusSet()
             Exit Sub
         End If
@@ -188,7 +188,7 @@ Partial Public Class FormSearchBank
 
     Private Sub TextBankText_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBankText.KeyDown
 
-        If buttonFlag Or baseButtonFlag Or XCommonDispControl.keyInputFlag < 1003 Then
+        If buttonFlag Or baseButtonFlag Or XCommonDispControl.keyInputFlag < CSendKeyAll Then
             e.Handled = True
             textFocusSet()
             Exit Sub
@@ -230,7 +230,7 @@ Partial Public Class FormSearchBank
 
     Private Sub TextBankText_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBankText.KeyPress
 
-        If buttonFlag Or baseButtonFlag Or XCommonDispControl.keyInputFlag < 1003 Then
+        If buttonFlag Or baseButtonFlag Or XCommonDispControl.keyInputFlag < CSendKeyAll Then
             e.Handled = True
             textFocusSet()
             Exit Sub

@@ -99,7 +99,7 @@ Public Class FormVFOMode
             ' The command carries the slot name from pGrVfoName, not the index. Index 0 sends "V"
             ' followed by the first name.
             func35GRComDataSet("V" & pGrVfoName(pGrVfoNo), 6)
-            func35GRComDataSet("", 1003)
+            func35GRComDataSet("", CSendKeyAll)
             viewVfoDataDisp(pGrVfoNo)                      'VFOデータの表示（共通表示関数）
             opeLogOut("VFO" & pGrVfoNo.ToString)
             textFocusSet()
@@ -122,7 +122,7 @@ Public Class FormVFOMode
             ' The log entry records the step value from pGrStep, not the list index.
             newData = pGrStep(pGrStepNo)
             func35GRComDataSet("ST" & funcStepDispChange(newData), 0)
-            func35GRComDataSet("", 1003)
+            func35GRComDataSet("", CSendKeyAll)
             viewStepDataDisp(newData)                                  'STEPデータの表示（共通表示関数）
             opeLogOut("STEP" & newData.ToString)
             textFocusSet()
@@ -144,7 +144,7 @@ Public Class FormVFOMode
         End If
         ' A change is dropped while another button action is running (buttonFlag or
         ' baseButtonFlag) or while keyInputFlag is below 1003.
-        If buttonFlag Or baseButtonFlag Or keyInputFlag < 1003 Then
+        If buttonFlag Or baseButtonFlag Or keyInputFlag < CSendKeyAll Then
             If newMode <> pGrMode Then
                 textFocusSet()
                 Exit Sub
@@ -158,7 +158,7 @@ Public Class FormVFOMode
                 pGrMode = CShort(newMode)
                 func35GRComDataSet("MD" & pGrMode, 0)
                 viewMdDataDisp(pGrMode)
-                func35GRComDataSet("", 1003)
+                func35GRComDataSet("", CSendKeyAll)
                 opeLogOut("MODE" & pGrMode.ToString)
             End If
             textFocusSet()
@@ -203,7 +203,7 @@ Public Class FormVFOMode
             If pGrAuOnOff <> auData Then
                 pGrAuOnOff = auData
                 func35GRComDataSet("AU" & pGrAuOnOff, 0)                   ' AU
-                func35GRComDataSet("", 1003)
+                func35GRComDataSet("", CSendKeyAll)
                 opeLogOut("AU" & pGrAuOnOff.ToString)
             End If
         Catch ex As Exception
@@ -245,7 +245,7 @@ Public Class FormVFOMode
                 viewRfAmpDataDisp(pGrRfAmpOffOn)
                 func35GRComDataSet("AP" & pGrRfAmpOffOn, 2)                   ' RfAmp
                 func35GRComDataSet("AP", 15)
-                func35GRComDataSet("", 1003)
+                func35GRComDataSet("", CSendKeyAll)
                 opeLogOut("AP" & pGrRfAmpOffOn.ToString)
 
             End If
@@ -264,7 +264,7 @@ Public Class FormVFOMode
             ' The stored value is 1-based: index 0 is sent as "BW1".
             pGrIfbw = ComboIfbw.SelectedIndex + 1                    'Ifbw設定
             func35GRComDataSet("BW" & pGrIfbw.ToString, 0)
-            func35GRComDataSet("", 1003)
+            func35GRComDataSet("", CSendKeyAll)
             opeLogOut("BW" & pGrIfbw.ToString)
             textFocusSet()
         Catch ex As Exception
@@ -278,7 +278,7 @@ Public Class FormVFOMode
             If (openFlag = False) Or (pComSearch = True) Then Exit Sub
             pGrHpf = ComboHpf.SelectedIndex               'Hpf設定
             func35GRComDataSet("HP" & pGrHpf.ToString, 0)
-            func35GRComDataSet("", 1003)
+            func35GRComDataSet("", CSendKeyAll)
             opeLogOut("HP" & pGrHpf.ToString)
             textFocusSet()
         Catch ex As Exception
@@ -292,7 +292,7 @@ Public Class FormVFOMode
             If (openFlag = False) Or (pComSearch = True) Then Exit Sub
             pGrLpf = ComboLpf.SelectedIndex               'Lpf設定
             func35GRComDataSet("LP" & pGrLpf.ToString, 0)
-            func35GRComDataSet("", 1003)
+            func35GRComDataSet("", CSendKeyAll)
             opeLogOut("LP" & pGrLpf.ToString)
             textFocusSet()
         Catch ex As Exception
@@ -307,7 +307,7 @@ Public Class FormVFOMode
             If (openFlag = False) Or (pComSearch = True) Then Exit Sub
             pGrDeEmphasis = ComboDeEmphasis.SelectedIndex             'DeEmphasis設定
             func35GRComDataSet("EN" & pGrDeEmphasis.ToString, 0)
-            func35GRComDataSet("", 1003)
+            func35GRComDataSet("", CSendKeyAll)
             opeLogOut("EN" & pGrDeEmphasis.ToString)
             textFocusSet()
         Catch ex As Exception
@@ -323,7 +323,7 @@ Public Class FormVFOMode
             If (openFlag = False) Or (pComSearch = True) Then Exit Sub
             pGrAgc = ComboAgc.SelectedIndex                        'AGC設定
             func35GRComDataSet("AC" & pGrAgc.ToString, 0)
-            func35GRComDataSet("", 1003)
+            func35GRComDataSet("", CSendKeyAll)
             opeLogOut("AC" & pGrAgc.ToString)
             textFocusSet()
         Catch ex As Exception
@@ -342,7 +342,7 @@ Public Class FormVFOMode
             ' The "00" format keeps two digits. Index 5 (0.5 s) is sent as "DT05" and index 37 as
             ' "DT37".
             func35GRComDataSet("DT" & pGrDelayTime.ToString("00"), 0)
-            func35GRComDataSet("", 1003)
+            func35GRComDataSet("", CSendKeyAll)
             opeLogOut("DT" & pGrDelayTime.ToString("00"))
             textFocusSet()
         Catch ex As Exception
@@ -389,7 +389,7 @@ Public Class FormVFOMode
                 viewPpOnOffDataDisp(pGrPpOnOff)
                 func35GRComDataSet("PP" & pGrPpOnOff, 2)                   ' pp
                 func35GRComDataSet("PP", 15)
-                func35GRComDataSet("", 1003)
+                func35GRComDataSet("", CSendKeyAll)
                 opeLogOut("PP" & pGrPpOnOff.ToString)
             End If
         Catch ex As Exception
@@ -405,7 +405,7 @@ Public Class FormVFOMode
             If (openFlag = False) Or (pComSearch = True) Then Exit Sub
             pGrCw = ComboCw.SelectedIndex                        'CW設定
             func35GRComDataSet("CW" & pGrCw.ToString, 0)
-            func35GRComDataSet("", 1003)
+            func35GRComDataSet("", CSendKeyAll)
             opeLogOut("CW" & pGrCw.ToString)
             textFocusSet()
         Catch ex As Exception

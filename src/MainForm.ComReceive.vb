@@ -654,7 +654,7 @@ Partial Public Class MainForm
                     ' Kinds of 1000 and above are never sent. Reaching one restores the panels,
                     ' dials, search list and focus, and clears the send state. keyInputFlag and
                     ' its two back copies shift only when the value changes.
-                    If sDataSndRet >= 1000 Then
+                    If sDataSndRet >= CSendKeyOnOff Then
                         If Not keyInputFlag = sDataSndRet Then
                             keyInputBack2Flag = keyInputBack1Flag
                             keyInputBack1Flag = keyInputFlag
@@ -693,10 +693,10 @@ Partial Public Class MainForm
                     Else
                         ' Every real command records 1001 as the current key input. The previous
                         ' two values shift only on a change.
-                        If Not keyInputFlag = 1001 Then
+                        If Not keyInputFlag = CSendKeyCom Then
                             keyInputBack2Flag = keyInputBack1Flag
                             keyInputBack1Flag = keyInputFlag
-                            keyInputFlag = 1001
+                            keyInputFlag = CSendKeyCom
                         End If
 
                         ' sDataFlag is 1 while commSend runs and 2 afterwards. Replies are matched

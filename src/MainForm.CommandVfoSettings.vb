@@ -133,7 +133,7 @@ CONTIME:
                 func35GRComDataSet("RQ", 13)
                 func35GRComDataSet("LS", 14)
                 func35GRComDataSet("LC1", 0)
-                func35GRComDataSet("", 1003)
+                func35GRComDataSet("", CSendKeyAll)
             End If
 ' Empty input jumps straight here, so the function returns True without sending.
 CONTIME2:
@@ -228,7 +228,7 @@ CONTIME2:
                     func35GRComDataSet("V" & pGrVfoName(pGrVfoNo), 6)
                     Call func35GRComModeChange()
                     '送信
-                    func35GRComDataSet("", 1003)
+                    func35GRComDataSet("", CSendKeyAll)
                     '各部表示
                     Call viewVfoDataDisp(pGrVfoNo)
                     Call opeLogOut("VFO" & pGrVfoNo.ToString())
@@ -259,7 +259,7 @@ CONTIME2:
                 func35GRComDataSet("V" & pGrVfoName(pGrVfoNo), 6)
                 Call func35GRComModeChange()
                 '送信
-                func35GRComDataSet("", 1003)
+                func35GRComDataSet("", CSendKeyAll)
                 '各部表示
                 Call viewVfoDataDisp(pGrVfoNo)
                 Call opeLogOut("VFO" & pGrVfoNo.ToString())
@@ -298,7 +298,7 @@ CONTIME2:
                 End If
                 func35GRComDataSet("AP" & pGrRfAmpOffOn.ToString(), 0)
                 '送信
-                func35GRComDataSet("", 1003)
+                func35GRComDataSet("", CSendKeyAll)
                 '各部表示
                 Call rfAmpDataDisp(pGrRfAmpOffOn)
                 Call opeLogOut("RF-AMP" & pGrRfAmpOffOn.ToString.ToString())
@@ -349,7 +349,7 @@ CONTIME2:
                     lStep = pGrStep(pGrStepNo)
                     func35GRComDataSet("ST" & funcStepDispChange(lStep), 0)
                     '送信
-                    func35GRComDataSet("", 1003)
+                    func35GRComDataSet("", CSendKeyAll)
                     '各部表示
                     Call viewStepDataDisp(lStep)
                     Call opeLogOut("STEP" & lStep.ToString())
@@ -382,7 +382,7 @@ CONTIME2:
                 ' the raw step value.
                 func35GRComDataSet("ST" & funcStepDispChange(lStep), 0)
                 '送信
-                func35GRComDataSet("", 1003)
+                func35GRComDataSet("", CSendKeyAll)
                 '各部表示
                 Call viewStepDataDisp(lStep)
                 Call opeLogOut("STEP" & lStep.ToString())
@@ -487,7 +487,7 @@ CONTIME2:
                     ' The follow-up queries go before the closing 1003, as in funcVfoChange.
                     Call func35GRComModeChange()
                     '送信
-                    func35GRComDataSet("", 1003)
+                    func35GRComDataSet("", CSendKeyAll)
                     Call opeLogOut("MODE" & pGrMode.ToString())
                     ' Mode 0 hides AGC items 0 and 2, and any other mode shows them again.
                     If pGrMode = 0 Then
@@ -613,7 +613,7 @@ CONTIME2:
                         func35GRComDataSet("AT" & pGrAtt.ToString(), 0)
                     End If
                     'データ送信
-                    func35GRComDataSet("", 1003)
+                    func35GRComDataSet("", CSendKeyAll)
                 End If
             End If
             Call textFocusSet()
@@ -656,7 +656,7 @@ CONTIME2:
                     ' the log uses the AM prefix.
                     grMuteSendSet()
                     '送信
-                    func35GRComDataSet("", 1003)
+                    func35GRComDataSet("", CSendKeyAll)
                     '各部表示
                     Call viewMuteDataDisp(pGrMute)
                     Call opeLogOut("AM" & pGrMute.ToString())
@@ -700,7 +700,7 @@ CONTIME2:
                     ' Sends AU0 or AU1 depending on the new state.
                     func35GRComDataSet("AU" & CStr(pGrAuOnOff), 0)
                     '送信
-                    func35GRComDataSet("", 1003)
+                    func35GRComDataSet("", CSendKeyAll)
                     '各部表示
                     Call viewAuOnOffDataDisp(pGrAuOnOff)
                     Call opeLogOut("AU" & pGrAuOnOff.ToString())
@@ -749,7 +749,7 @@ CONTIME2:
                     func35GRComDataSet("BW" & pGrIfbw.ToString(), 0)
                     Call func35GRComModeChange()
                     '送信
-                    func35GRComDataSet("", 1003)
+                    func35GRComDataSet("", CSendKeyAll)
                     '各部表示
                     Call viewIfbwDataDisp(pGrIfbw)
                     Call opeLogOut("BW" & pGrIfbw.ToString())
@@ -780,7 +780,7 @@ CONTIME2:
                 ' The follow-up queries go before the closing 1003, as in the menu handler.
                 Call func35GRComModeChange()
                 '送信
-                func35GRComDataSet("", 1003)
+                func35GRComDataSet("", CSendKeyAll)
                 '各部表示
                 Call viewIfbwDataDisp(pGrIfbw)
                 Call opeLogOut("BW" & pGrIfbw.ToString())

@@ -51,7 +51,7 @@ Partial Public Class MainForm
         TimerDial.Enabled = False
         ' Releasing the dial returns the key state to idle (1003). The bank, scan and poll code
         ' only acts in that state.
-        keyInputFlag = 1003
+        keyInputFlag = CSendKeyAll
 
     End Sub
     Private Sub PictureDial_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureDial.MouseMove
@@ -138,10 +138,10 @@ Partial Public Class MainForm
 
         ' The older flag values are shifted back only when entering state 1001. Repeated dial
         ' steps then do not fill the history with 1001.
-        If keyInputFlag <> 1001 Then
+        If keyInputFlag <> CSendKeyCom Then
             keyInputBack2Flag = keyInputBack1Flag
             keyInputBack1Flag = keyInputFlag
-            keyInputFlag = 1001
+            keyInputFlag = CSendKeyCom
         End If
         TimerSendRf.Enabled = True
 
@@ -157,7 +157,7 @@ Partial Public Class MainForm
             Dim s As String = rfDataDispChange(pGrVfo(pGrVfoNo).rf)
             func35GRComDataSet("RF" & s, LM0_ON)
             funcMHz7Seg(s)
-            func35GRComDataSet("", 1003)
+            func35GRComDataSet("", CSendKeyAll)
         Catch ex As Exception
         End Try
 
@@ -216,7 +216,7 @@ Partial Public Class MainForm
 
         ' This re-entry guard blocks a second command sequence while one is being queued or a dial
         ' send is still pending.
-        If buttonFlag Or baseButtonFlag Or keyInputFlag < 1003 Then
+        If buttonFlag Or baseButtonFlag Or keyInputFlag < CSendKeyAll Then
             textFocusSet()
             Exit Sub
         End If
@@ -245,7 +245,7 @@ Partial Public Class MainForm
             Case 0
                 funcSeDataSet(pGrBankNo)
                 funcViewBankDisp(pGrBankNo)
-                func35GRComDataSet("", 1003)
+                func35GRComDataSet("", CSendKeyAll)
                 textFocusSet()
             Case Else
                 pComSearch = True
@@ -371,7 +371,7 @@ Partial Public Class MainForm
     'Scan Data Send Control
     Private Sub scanSendControl(ByVal flag As Integer)
 
-        If buttonFlag Or baseButtonFlag Or keyInputFlag < 1003 Then
+        If buttonFlag Or baseButtonFlag Or keyInputFlag < CSendKeyAll Then
             textFocusSet()
             Exit Sub
         End If
@@ -393,7 +393,7 @@ Partial Public Class MainForm
         func35GRComDataSet(s1, LM0_ON)
         Select Case flag
             Case 0
-                func35GRComDataSet("", 1003)
+                func35GRComDataSet("", CSendKeyAll)
                 textFocusSet()
             Case 1
                 func35GRComDataSet("LC1", LM0_ON)
@@ -429,7 +429,7 @@ Partial Public Class MainForm
                     End If
                     func35GRComDataSet(s1, LM40_ON)
                 End If
-                func35GRComDataSet("", 1003)
+                func35GRComDataSet("", CSendKeyAll)
         End Select
         buttonFlag = False
         baseButtonFlag = False
@@ -438,7 +438,7 @@ Partial Public Class MainForm
     'Scan All Vfile Acsees
     Private Sub ButtonScanAllGet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        If buttonFlag Or baseButtonFlag Or keyInputFlag < 1003 Then
+        If buttonFlag Or baseButtonFlag Or keyInputFlag < CSendKeyAll Then
             textFocusSet()
             Exit Sub
         End If
@@ -459,7 +459,7 @@ Partial Public Class MainForm
         Next
         '
         If f Then
-            func35GRComDataSet("", 1003)
+            func35GRComDataSet("", CSendKeyAll)
             sComMemChRcv = True
             dispComControlLockUnlock(False)
         End If
@@ -484,7 +484,7 @@ Partial Public Class MainForm
             ' During a memory-channel read, the read position is moved up to the write position,
             ' so queued requests that have not been read are passed over.
             sDataRpoint = sDataWpoint
-            func35GRComDataSet("", 1003)
+            func35GRComDataSet("", CSendKeyAll)
         Else
             ' Otherwise the VFO mode, frequency, volume and squelch shown on the panel are sent
             ' again.
@@ -494,7 +494,7 @@ Partial Public Class MainForm
             func35GRComDataSet("VL" & pGrVol.ToString, LM0_ON)
             func35GRComDataSet("RQ" & pGrSqueNoiseVal.ToString, LM0_ON)
             func35GRComDataSet("LS" & pGrSqueLevelVal.ToString, LM0_ON)
-            func35GRComDataSet("", 1003)
+            func35GRComDataSet("", CSendKeyAll)
         End If
         ButtonBankUP.Enabled = False
         ButtonBankDOWN.Enabled = False
@@ -538,7 +538,7 @@ Partial Public Class MainForm
                             f = True
                         End If
                         If f Then
-                            func35GRComDataSet("", 1003)
+                            func35GRComDataSet("", CSendKeyAll)
                         End If
                     End If
             End Select
@@ -552,7 +552,7 @@ L0:
             ' The receiver is polled only while no key or dial send is pending (flag 1003) and no
             ' bank search is running. While busy, the count is held at 3, so the first poll after
             ' becoming idle comes four ticks later.
-            If keyInputFlag = 1003 And Not pComSearch Then
+            If keyInputFlag = CSendKeyAll And Not pComSearch Then
                 If pCommLmCnt <= 0 Then
                     If pGrAttAuto = 0 Then
                         commSendLm0("LM0")

@@ -33,7 +33,7 @@ Partial Public Class MainForm
                     ' Every setting command is followed by this empty call with 1003.
                     ' TextCommand_KeyDown compares keyInputFlag against the same value before it
                     ' lets a typed command through.
-                    func35GRComDataSet("", 1000 + 3)
+                    func35GRComDataSet("", CSendKeyAll)
                     ' The display and the log follow the send, so an exception from the send skips
                     ' both.
                     viewHpfDataDisp(pGrHpf)
@@ -72,7 +72,7 @@ Partial Public Class MainForm
                 End If
 
                 func35GRComDataSet("HP" & pGrHpf.ToString, 0)
-                func35GRComDataSet("", 1000 + 3)
+                func35GRComDataSet("", CSendKeyAll)
                 viewHpfDataDisp(pGrHpf)
                 opeLogOut("HP" & pGrHpf.ToString)
 
@@ -123,7 +123,7 @@ Partial Public Class MainForm
                     pGrLpf = FreqString
 
                     func35GRComDataSet("LP" & pGrLpf.ToString, 0)
-                    func35GRComDataSet("", 1000 + 3)
+                    func35GRComDataSet("", CSendKeyAll)
                     viewLpfDataDisp(pGrLpf)
                     opeLogOut("LP" & pGrLpf.ToString)
                 End If
@@ -155,7 +155,7 @@ Partial Public Class MainForm
                 End If
 
                 func35GRComDataSet("LP" & pGrLpf.ToString, 0)
-                func35GRComDataSet("", 1000 + 3)
+                func35GRComDataSet("", CSendKeyAll)
                 viewLpfDataDisp(pGrLpf)
                 opeLogOut("LP" & pGrLpf.ToString)
 
@@ -204,7 +204,7 @@ Partial Public Class MainForm
 
 
                     func35GRComDataSet("EN" & pGrDeEmphasis.ToString, 0)
-                    func35GRComDataSet("", 1000 + 3)
+                    func35GRComDataSet("", CSendKeyAll)
                     viewDeEmphasisDataDisp(pGrDeEmphasis)
                     opeLogOut("EN" & pGrDeEmphasis.ToString)
                 End If
@@ -236,7 +236,7 @@ Partial Public Class MainForm
                 End If
 
                 func35GRComDataSet("EN" & pGrDeEmphasis.ToString, 0)
-                func35GRComDataSet("", 1000 + 3)
+                func35GRComDataSet("", CSendKeyAll)
                 viewDeEmphasisDataDisp(pGrDeEmphasis)
                 opeLogOut("EN" & pGrDeEmphasis.ToString)
 
@@ -292,7 +292,7 @@ Partial Public Class MainForm
                     pGrAgc = FreqString
 
                     func35GRComDataSet("AC" & pGrAgc.ToString, 0)
-                    func35GRComDataSet("", 1000 + 3)
+                    func35GRComDataSet("", CSendKeyAll)
                     viewAgcDataDisp(pGrAgc)
                     opeLogOut("AC" & pGrAgc.ToString)
                 End If
@@ -333,7 +333,7 @@ Partial Public Class MainForm
 
 
                 func35GRComDataSet("AC" & pGrAgc.ToString, 0)
-                func35GRComDataSet("", 1000 + 3)
+                func35GRComDataSet("", CSendKeyAll)
                 viewAgcDataDisp(pGrAgc)
                 opeLogOut("AC" & pGrAgc.ToString)
 
@@ -381,7 +381,7 @@ Partial Public Class MainForm
                 ' gives "DT12". Unlike the other settings, this method has no check against the
                 ' current value.
                 func35GRComDataSet("DT" & pGrDelayTime.ToString("00"), 0)
-                func35GRComDataSet("", 1000 + 3)
+                func35GRComDataSet("", CSendKeyAll)
                 viewDtDataDisp(pGrDelayTime)
                 opeLogOut("DT" & pGrDelayTime.ToString("00"))
 
@@ -433,7 +433,7 @@ Partial Public Class MainForm
                     ' For a Short, CStr and ToString give the same digits, so the sent text and
                     ' the logged text match.
                     func35GRComDataSet("PP" & CStr(wPpOnOff), 0)
-                    func35GRComDataSet("", 1000 + 3)
+                    func35GRComDataSet("", CSendKeyAll)
                     viewPpOnOffDataDisp(wPpOnOff)
                     opeLogOut("PP" & wPpOnOff.ToString)
 
@@ -477,7 +477,7 @@ Partial Public Class MainForm
 
 
                     func35GRComDataSet("CW" & pGrCw.ToString, 0)
-                    func35GRComDataSet("", 1000 + 3)
+                    func35GRComDataSet("", CSendKeyAll)
                     viewCwDataDisp(pGrCw)
                     opeLogOut("CW" & pGrCw.ToString)
                 End If
@@ -507,7 +507,7 @@ Partial Public Class MainForm
                 End If
 
                 func35GRComDataSet("CW" & pGrCw.ToString, 0)
-                func35GRComDataSet("", 1000 + 3)
+                func35GRComDataSet("", CSendKeyAll)
                 viewCwDataDisp(pGrCw)
                 opeLogOut("CW" & pGrCw.ToString)
 
@@ -540,7 +540,7 @@ Partial Public Class MainForm
 
             'パラメータモード中の送信部
 
-            If buttonFlag = True Or baseButtonFlag = True Or keyInputFlag < 1003 Then
+            If buttonFlag = True Or baseButtonFlag = True Or keyInputFlag < CSendKeyAll Then
                 ' While either button flag is set or keyInputFlag is below 1003, every key is
                 ' swallowed and focus is reset, so no typed command can go out.
                 e.Handled = True

@@ -232,11 +232,9 @@ errPoint:
         ' On any error it still jumps to the base WndProc, so messages are never left unhandled.
         On Error GoTo errMove
 
-        Dim num As Integer = msg.Msg
-
-        ' &HF is WM_PAINT. Each repaint restarts the dial, meter, volume and squelch draw timers
-        ' so the graphics are redrawn after the window is uncovered.
-        If (num = &HF) Then
+        ' Each repaint restarts the dial, meter, volume and squelch draw timers so the graphics
+        ' are redrawn after the window is uncovered.
+        If msg.Msg = WM_PAINT Then
             TimerDialDraw.Enabled = True
 
             TimerSignalMater.Enabled = True
@@ -489,9 +487,9 @@ errPoint:
             comOpenCloseDispControl()
 
             'コントロロック
-            keyInputBack2Flag = 1000
-            keyInputBack1Flag = 1000
-            keyInputFlag = 1000
+            keyInputBack2Flag = CSendKeyOnOff
+            keyInputBack1Flag = CSendKeyOnOff
+            keyInputFlag = CSendKeyOnOff
 
             '変数読込み
             initEditLastDataPut()

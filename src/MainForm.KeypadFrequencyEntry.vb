@@ -156,7 +156,7 @@ Partial Public Class MainForm
     Private Sub ButtonKeyNo1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonKeyNo1.Click
         ' Input is refused while another handler holds the flags or while keyInputFlag is below
         ' 1003. Focus is still reset, so keyboard input keeps going to the right box.
-        If buttonFlag Or baseButtonFlag Or keyInputFlag < 1003 Then
+        If buttonFlag Or baseButtonFlag Or keyInputFlag < CSendKeyAll Then
             textFocusSet()
             Exit Sub
         End If
@@ -175,7 +175,7 @@ Partial Public Class MainForm
 
     '数字キー2が押された時の処理
     Private Sub ButtonKeyNo2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonKeyNo2.Click
-        If buttonFlag Or baseButtonFlag Or keyInputFlag < 1003 Then
+        If buttonFlag Or baseButtonFlag Or keyInputFlag < CSendKeyAll Then
             textFocusSet()
             Exit Sub
         End If
@@ -194,7 +194,7 @@ Partial Public Class MainForm
 
     '数字キー3が押された時の処理
     Private Sub ButtonKeyNo3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonKeyNo3.Click
-        If buttonFlag Or baseButtonFlag Or keyInputFlag < 1003 Then
+        If buttonFlag Or baseButtonFlag Or keyInputFlag < CSendKeyAll Then
             textFocusSet()
             Exit Sub
         End If
@@ -213,7 +213,7 @@ Partial Public Class MainForm
 
     '数字キー4が押された時の処理
     Private Sub ButtonKeyNo4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonKeyNo4.Click
-        If buttonFlag Or baseButtonFlag Or keyInputFlag < 1003 Then
+        If buttonFlag Or baseButtonFlag Or keyInputFlag < CSendKeyAll Then
             textFocusSet()
             Exit Sub
         End If
@@ -232,7 +232,7 @@ Partial Public Class MainForm
 
     '数字キー5が押された時の処理
     Private Sub ButtonKeyNo5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonKeyNo5.Click
-        If buttonFlag Or baseButtonFlag Or keyInputFlag < 1003 Then
+        If buttonFlag Or baseButtonFlag Or keyInputFlag < CSendKeyAll Then
             textFocusSet()
             Exit Sub
         End If
@@ -251,7 +251,7 @@ Partial Public Class MainForm
 
     '数字キー6が押された時の処理
     Private Sub ButtonKeyNo6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonKeyNo6.Click
-        If buttonFlag Or baseButtonFlag Or keyInputFlag < 1003 Then
+        If buttonFlag Or baseButtonFlag Or keyInputFlag < CSendKeyAll Then
             textFocusSet()
             Exit Sub
         End If
@@ -270,7 +270,7 @@ Partial Public Class MainForm
 
     '数字キー7が押された時の処理
     Private Sub ButtonKeyNo7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonKeyNo7.Click
-        If buttonFlag Or baseButtonFlag Or keyInputFlag < 1003 Then
+        If buttonFlag Or baseButtonFlag Or keyInputFlag < CSendKeyAll Then
             textFocusSet()
             Exit Sub
         End If
@@ -289,7 +289,7 @@ Partial Public Class MainForm
 
     '数字キー8が押された時の処理
     Private Sub ButtonKeyNo8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonKeyNo8.Click
-        If buttonFlag Or baseButtonFlag Or keyInputFlag < 1003 Then
+        If buttonFlag Or baseButtonFlag Or keyInputFlag < CSendKeyAll Then
             textFocusSet()
             Exit Sub
         End If
@@ -308,7 +308,7 @@ Partial Public Class MainForm
 
     '数字キー9が押された時の処理
     Private Sub ButtonKeyNo9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonKeyNo9.Click
-        If buttonFlag Or baseButtonFlag Or keyInputFlag < 1003 Then
+        If buttonFlag Or baseButtonFlag Or keyInputFlag < CSendKeyAll Then
             textFocusSet()
             Exit Sub
         End If
@@ -328,7 +328,7 @@ Partial Public Class MainForm
 
     'ドット(.)キーが押された時の処理
     Private Sub ButtonKeyNoPoint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonKeyNoPoint.Click
-        If buttonFlag Or baseButtonFlag Or keyInputFlag < 1003 Then
+        If buttonFlag Or baseButtonFlag Or keyInputFlag < CSendKeyAll Then
             textFocusSet()
             Exit Sub
         End If
@@ -347,7 +347,7 @@ Partial Public Class MainForm
 
     '数字キー0が押された時の処理
     Private Sub ButtonKeyNo0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonKeyNo0.Click
-        If buttonFlag Or baseButtonFlag Or keyInputFlag < 1003 Then
+        If buttonFlag Or baseButtonFlag Or keyInputFlag < CSendKeyAll Then
             textFocusSet()
             Exit Sub
         End If
@@ -497,7 +497,7 @@ Partial Public Class MainForm
             End If
             ' The second call, with 1003, is queued only when no search is running.
             If pComSearch = False Then
-                func35GRComDataSet("", 1003)
+                func35GRComDataSet("", CSendKeyAll)
             End If
 
         Catch ex As Exception
@@ -506,7 +506,7 @@ Partial Public Class MainForm
 
     Private Sub LabelVfoFreq_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelVfoFreq.Click
         Try
-            If buttonFlag Or baseButtonFlag Or keyInputFlag < 1003 Then
+            If buttonFlag Or baseButtonFlag Or keyInputFlag < CSendKeyAll Then
                 textFocusSet()
                 Exit Sub
             End If
@@ -526,7 +526,7 @@ Partial Public Class MainForm
 
     Private Sub LabelVfoFreq_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelVfoFreq.DoubleClick
         Try
-            If buttonFlag Or baseButtonFlag Or keyInputFlag < 1003 Then
+            If buttonFlag Or baseButtonFlag Or keyInputFlag < CSendKeyAll Then
                 textFocusSet()
                 Exit Sub
             End If
@@ -544,7 +544,7 @@ Partial Public Class MainForm
 
     Private Sub TextVfoFreq_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextVfoFreq.Click
         Try
-            If buttonFlag Or baseButtonFlag Or keyInputFlag < 1003 Then
+            If buttonFlag Or baseButtonFlag Or keyInputFlag < CSendKeyAll Then
                 textFocusSet()
                 Exit Sub
             End If
@@ -561,7 +561,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub TextVfoFreq_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextVfoFreq.KeyDown
-        If buttonFlag Or baseButtonFlag Or keyInputFlag < 1003 Then
+        If buttonFlag Or baseButtonFlag Or keyInputFlag < CSendKeyAll Then
             e.Handled = True
             textFocusSet()
             Exit Sub
@@ -617,7 +617,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub TextVfoFreq_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextVfoFreq.KeyPress
-        If buttonFlag Or baseButtonFlag Or keyInputFlag < 1003 Then
+        If buttonFlag Or baseButtonFlag Or keyInputFlag < CSendKeyAll Then
             e.Handled = True
             textFocusSet()
             Exit Sub

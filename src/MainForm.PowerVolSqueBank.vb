@@ -397,7 +397,7 @@ Partial Public Class MainForm
         If TimerDial.Enabled Then
             grVolSendSet()
             TimerDial.Enabled = False
-            keyInputFlag = 1003
+            keyInputFlag = CSendKeyAll
         End If
     End Sub
     Private Sub PictureDialSque_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureDialSque.Click
@@ -476,7 +476,7 @@ Partial Public Class MainForm
                 grSqueLevelSendSet()
             End If
             TimerDial.Enabled = False
-            keyInputFlag = 1003
+            keyInputFlag = CSendKeyAll
 
         End If
     End Sub
@@ -612,11 +612,11 @@ Partial Public Class MainForm
             ' While searching, or while keyInputFlag is below 1003, the command goes out at once.
             ' Otherwise it is queued and followed by an empty entry coded 1003, like the other
             ' queued commands. The value is appended unpadded, as in "AM0".
-            If pComSearch Or keyInputFlag < 1003 Then                                     '2011/08/02
+            If pComSearch Or keyInputFlag < CSendKeyAll Then                                     '2011/08/02
                 commSend("AM" & pGrMute)
             Else
                 func35GRComDataSet("AM" & pGrMute, 0)
-                func35GRComDataSet("", 1003)
+                func35GRComDataSet("", CSendKeyAll)
             End If
 
         Catch ex As System.Exception
@@ -624,34 +624,34 @@ Partial Public Class MainForm
     End Sub
     Private Sub grVolSendSet()
         Try
-            If pComSearch Or keyInputFlag < 1003 Then                                     '2011/08/02
+            If pComSearch Or keyInputFlag < CSendKeyAll Then                                     '2011/08/02
                 ' For example, volume 5 is sent as "VL5", not "VL005".
                 commSend("VL" & pGrVol)
             Else
                 func35GRComDataSet("VL" & pGrVol, 0)
-                func35GRComDataSet("", 1003)
+                func35GRComDataSet("", CSendKeyAll)
             End If
         Catch ex As System.Exception
         End Try
     End Sub
     Private Sub grSqueNoiseSendSet()
         Try
-            If pComSearch Or keyInputFlag < 1003 Then                                     '2011/08/02
+            If pComSearch Or keyInputFlag < CSendKeyAll Then                                     '2011/08/02
                 commSend("RQ" & pGrSqueNoiseVal)
             Else
                 func35GRComDataSet("RQ" & pGrSqueNoiseVal, 0)
-                func35GRComDataSet("", 1003)
+                func35GRComDataSet("", CSendKeyAll)
             End If
         Catch ex As System.Exception
         End Try
     End Sub
     Private Sub grSqueLevelSendSet()
         Try
-            If pComSearch Or keyInputFlag < 1003 Then                                     '2011/08/02
+            If pComSearch Or keyInputFlag < CSendKeyAll Then                                     '2011/08/02
                 commSend("LS" & pGrSqueLevelVal)
             Else
                 func35GRComDataSet("LS" & pGrSqueLevelVal, 0)
-                func35GRComDataSet("", 1003)
+                func35GRComDataSet("", CSendKeyAll)
             End If
         Catch ex As System.Exception
         End Try
@@ -664,7 +664,7 @@ Partial Public Class MainForm
         End If
         ' While busy, a new mode is dropped, not queued, and pGrMode stays unchanged. The display
         ' therefore still shows the old mode.
-        If buttonFlag Or baseButtonFlag Or keyInputFlag < 1003 Then                        '2010/11/17
+        If buttonFlag Or baseButtonFlag Or keyInputFlag < CSendKeyAll Then                        '2010/11/17
             If newMode <> pGrMode Then
                 textFocusSet()
                 Exit Sub
@@ -675,7 +675,7 @@ Partial Public Class MainForm
             If newMode <> pGrMode Then
                 pGrMode = newMode
                 func35GRComDataSet("MD" & pGrMode, 0)
-                func35GRComDataSet("", 1003)
+                func35GRComDataSet("", CSendKeyAll)
             End If
             textFocusSet()
             buttonFlag = False
@@ -767,7 +767,7 @@ Partial Public Class MainForm
                 For i = 0 To 19
                     func35GRComDataSet("SR" & i.ToString("00"), 30)                                             '2011/10/30
                 Next i
-                func35GRComDataSet("", 1003)
+                func35GRComDataSet("", CSendKeyAll)
             End If
         Catch ex As System.Exception
         End Try
@@ -796,7 +796,7 @@ Partial Public Class MainForm
                 For i = 0 To 19
                     funcSeDataSet(i)                                                                            '2011/10/30
                 Next i
-                func35GRComDataSet("", 1003)
+                func35GRComDataSet("", CSendKeyAll)
             End If
         Catch ex As System.Exception
         End Try

@@ -23,9 +23,9 @@ Module XCommonDispControl
     Public pDispForeColorOff As Color   '表示文字反転色(OFF)
     Public pDispBackColorOff As Color   '表示文字反転色(OFF)
 
-    Public keyInputBack2Flag As Short = 1000 '二つ前のキー入力値
-    Public keyInputBack1Flag As Short = 1000 '一つ前のキー入力値
-    Public keyInputFlag As Short = 1000 'キー入力値
+    Public keyInputBack2Flag As Short = CSendKeyOnOff '二つ前のキー入力値
+    Public keyInputBack1Flag As Short = CSendKeyOnOff '一つ前のキー入力値
+    Public keyInputFlag As Short = CSendKeyOnOff 'キー入力値
     Public keyFuncFlag As Boolean = False    'キー押下中フラグ
     Public baseButtonFlag As Boolean = True  '基本ボタン操作可否フラグ
 
@@ -188,7 +188,7 @@ Module XCommonDispControl
                 pGrAuOnOff = auData
                 '５ｍｓ以内に送信処理を!!"AU+pGrAuOnOff + pGrCrCr
                 Call func35GRComDataSet("AU" & pGrAuOnOff, 0)
-                Call func35GRComDataSet("", 1003)
+                Call func35GRComDataSet("", CSendKeyAll)
             End If
         Catch er
         End Try
@@ -306,7 +306,7 @@ Module XCommonDispControl
                 pGrIfbw = ifbwData
                 '５ｍｓ以内に送信処理を!!"BW"+ifbwData + pGrCrCr
                 Call func35GRComDataSet("BW" & ifbwData, 0)
-                Call func35GRComDataSet("", 1003)
+                Call func35GRComDataSet("", CSendKeyAll)
             End If
         Catch er
         End Try
