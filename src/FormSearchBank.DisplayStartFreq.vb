@@ -1,7 +1,7 @@
 Partial Public Class FormSearchBank
     Inherits System.Windows.Forms.Form
 
-#Region "DISPLAY SUB FUNVTIONS"
+#Region "DISPLAY SUB FUNCTIONS"
     'BANK Modeの表示
     Private Sub bankModeDispSelectSet(ByVal mdData As Short, ByVal mdDataOld As Short)
         ' On any runtime error, control jumps to the label at the end and the display is left as
@@ -320,10 +320,10 @@ exitBankAttDispSet:
             TextBankHFreq.ForeColor = Color.White
             ' White on grey (64,64,64) is what the click handler reads as inactive. Keep these
             ' colours in step with the ForeColor test there.
-            TextBankHFreq.BackColor = Color.FromArgb(CType(64, Byte), CType(64, Byte), CType(64, Byte))
+            TextBankHFreq.BackColor = Color.FromArgb(64, 64, 64)
 
             TextBankText.ForeColor = Color.White
-            TextBankText.BackColor = Color.FromArgb(CType(64, Byte), CType(64, Byte), CType(64, Byte))
+            TextBankText.BackColor = Color.FromArgb(64, 64, 64)
 
             ' pDispFFTMode 0 is the low box and 1 is the high box.
             pDispFFTMode = 0    'LowMode
@@ -530,13 +530,13 @@ exitBankAttDispSet:
 
         Try
             TextBankLFreq.ForeColor = Color.White
-            TextBankLFreq.BackColor = Color.FromArgb(CType(64, Byte), CType(64, Byte), CType(64, Byte))
+            TextBankLFreq.BackColor = Color.FromArgb(64, 64, 64)
 
             TextBankHFreq.ForeColor = Color.Black
             TextBankHFreq.BackColor = Color.White
 
             TextBankText.ForeColor = Color.White
-            TextBankText.BackColor = Color.FromArgb(CType(64, Byte), CType(64, Byte), CType(64, Byte))
+            TextBankText.BackColor = Color.FromArgb(64, 64, 64)
 
             pDispFFTMode = 1   'HIGHMode
             pDispFFTBk = TextBankHFreq.Text

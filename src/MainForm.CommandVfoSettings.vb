@@ -342,7 +342,7 @@ CONTIME2:
             '通信OFF,
             If pComOpen = True And pComSearch = False Then
                 lToolItems = e.ClickedItem
-                lStepNo = CShort(CInt(lToolItems.Tag))
+                lStepNo = CShort(lToolItems.Tag)
                 '現在のモードと異なる
                 If pGrStepNo <> lStepNo Then
                     pGrStepNo = lStepNo
@@ -461,7 +461,7 @@ CONTIME2:
             '通信OFF,
             If pComOpen = True And pComSearch = False Then
                 lToolItems = e.ClickedItem
-                Call funcModeChange(CShort(CInt(lToolItems.Tag)))
+                Call funcModeChange(CShort(lToolItems.Tag))
             End If
             Call textFocusSet()
         Catch ex As Exception
@@ -572,7 +572,7 @@ CONTIME2:
                 ' Focus is restored here only on error, because funcAttChange restores it itself
                 ' when called.
                 lToolItems = e.ClickedItem
-                Call funcAttChange(CShort(CInt(lToolItems.Tag)))
+                Call funcAttChange(CShort(lToolItems.Tag))
             End If
         Catch ex As Exception
             textFocusSet()
@@ -742,7 +742,7 @@ CONTIME2:
             '通信OFF,
             If pComOpen = True And pComSearch = False Then
                 lToolItems = e.ClickedItem
-                lIfbw = CShort(CInt(lToolItems.Tag))
+                lIfbw = CShort(lToolItems.Tag)
                 '現在のモードと異なる
                 If pGrIfbw <> lIfbw Then
                     pGrIfbw = lIfbw

@@ -17,17 +17,17 @@ Partial Public Class MainForm
             ' restores focus.
             If pComOpen = True And pComSearch = False Then
 
-                Dim ToolStripItem As ToolStripMenuItem
-                Dim FreqString As Short
+                Dim lToolItems As ToolStripMenuItem
+                Dim lHpf As Short
 
-                ToolStripItem = CType(e.ClickedItem, ToolStripMenuItem)
+                lToolItems = CType(e.ClickedItem, ToolStripMenuItem)
                 ' The menu item's Tag holds the setting number. A Tag that cannot convert to a
                 ' Short throws, and the catch below leaves the setting unchanged.
-                FreqString = CShort(CInt(ToolStripItem.Tag))
+                lHpf = CShort(lToolItems.Tag)
 
                 ' Picking the item already in effect sends and logs nothing.
-                If pGrHpf <> FreqString Then
-                    pGrHpf = FreqString
+                If pGrHpf <> lHpf Then
+                    pGrHpf = lHpf
 
                     func35GRComDataSet("HP" & pGrHpf.ToString, 0)
                     ' Every setting command is followed by this empty call with 1003.
@@ -113,14 +113,14 @@ Partial Public Class MainForm
 
             If pComOpen = True And pComSearch = False Then
 
-                Dim ToolStripItem As ToolStripMenuItem
-                Dim FreqString As Short
+                Dim lToolItems As ToolStripMenuItem
+                Dim lLpf As Short
 
-                ToolStripItem = CType(e.ClickedItem, ToolStripMenuItem)
-                FreqString = CShort(CInt(ToolStripItem.Tag))
+                lToolItems = CType(e.ClickedItem, ToolStripMenuItem)
+                lLpf = CShort(lToolItems.Tag)
 
-                If pGrLpf <> FreqString Then
-                    pGrLpf = FreqString
+                If pGrLpf <> lLpf Then
+                    pGrLpf = lLpf
 
                     func35GRComDataSet("LP" & pGrLpf.ToString, 0)
                     func35GRComDataSet("", CSendKeyAll)
@@ -193,14 +193,14 @@ Partial Public Class MainForm
 
             If pComOpen = True And pComSearch = False Then
 
-                Dim ToolStripItem As ToolStripMenuItem
-                Dim FreqString As Short
+                Dim lToolItems As ToolStripMenuItem
+                Dim lDeEmphasis As Short
 
-                ToolStripItem = CType(e.ClickedItem, ToolStripMenuItem)
-                FreqString = CShort(CInt(ToolStripItem.Tag))
+                lToolItems = CType(e.ClickedItem, ToolStripMenuItem)
+                lDeEmphasis = CShort(lToolItems.Tag)
 
-                If pGrDeEmphasis <> FreqString Then
-                    pGrDeEmphasis = FreqString
+                If pGrDeEmphasis <> lDeEmphasis Then
+                    pGrDeEmphasis = lDeEmphasis
 
 
                     func35GRComDataSet("EN" & pGrDeEmphasis.ToString, 0)
@@ -274,22 +274,22 @@ Partial Public Class MainForm
 
             If pComOpen = True And pComSearch = False Then
 
-                Dim ToolStripItem As ToolStripMenuItem
-                Dim FreqString As Short
+                Dim lToolItems As ToolStripMenuItem
+                Dim lAgc As Short
 
-                ToolStripItem = CType(e.ClickedItem, ToolStripMenuItem)
-                FreqString = CShort(CInt(ToolStripItem.Tag))
+                lToolItems = CType(e.ClickedItem, ToolStripMenuItem)
+                lAgc = CShort(lToolItems.Tag)
 
                 ' In mode 0 only AGC values 1 and 3 are accepted. Any other pick is replaced by
                 ' the current value, so the comparison below fails and nothing is sent or logged.
                 If pGrMode = 0 Then
-                    If FreqString <> 1 And FreqString <> 3 Then
-                        FreqString = pGrAgc
+                    If lAgc <> 1 And lAgc <> 3 Then
+                        lAgc = pGrAgc
                     End If
                 End If
 
-                If pGrAgc <> FreqString Then
-                    pGrAgc = FreqString
+                If pGrAgc <> lAgc Then
+                    pGrAgc = lAgc
 
                     func35GRComDataSet("AC" & pGrAgc.ToString, 0)
                     func35GRComDataSet("", CSendKeyAll)
@@ -466,14 +466,14 @@ Partial Public Class MainForm
         Try
             If pComOpen = True And pComSearch = False Then
 
-                Dim ToolStripItem As ToolStripMenuItem
-                Dim FreqString As Short
+                Dim lToolItems As ToolStripMenuItem
+                Dim lCw As Short
 
-                ToolStripItem = CType(e.ClickedItem, ToolStripMenuItem)
-                FreqString = CShort(CInt(ToolStripItem.Tag))
+                lToolItems = CType(e.ClickedItem, ToolStripMenuItem)
+                lCw = CShort(lToolItems.Tag)
 
-                If pGrCw <> FreqString Then
-                    pGrCw = FreqString
+                If pGrCw <> lCw Then
+                    pGrCw = lCw
 
 
                     func35GRComDataSet("CW" & pGrCw.ToString, 0)

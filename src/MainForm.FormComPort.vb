@@ -69,7 +69,7 @@ Partial Public Class MainForm
         currentScreenBound = Screen.GetBounds(myScreenTopLeft)
 
 
-        Me.Top = CInt(8)
+        Me.Top = 8
 
         'Lineview
         func35GRInitialDate()

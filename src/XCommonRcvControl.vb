@@ -232,7 +232,7 @@ e_Exit:
             Next
             funcStepToNoChange = 0
         Catch ex As Exception
-            Return CShort(0)
+            Return 0
         End Try
     End Function
 
@@ -281,7 +281,7 @@ e_Exit:
     Public Sub muteDataSet(ByVal rcvData As String)
         Try
             ' Everything after the code is read as the mute status.
-            pGrMute = CShort(CInt(Mid$(rcvData, 3)))
+            pGrMute = CShort(Mid$(rcvData, 3))
             Call viewMuteDataDisp(pGrMute)
         Catch ex As Exception
 

@@ -79,22 +79,19 @@ Module XSystemCheck
 
         ' GetFolderPath returns an empty string when the folder does not exist, so callers should
         ' check for an empty string before building paths.
-        Dim path As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.DesktopDirectory)
-        Return path
+        Return System.Environment.GetFolderPath(System.Environment.SpecialFolder.DesktopDirectory)
     End Function
 
     '====Returns the Windows\System directory====
     Public Function GetWindowsSystem() As String
 
-        Dim path As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.System)
-        Return path
+        Return System.Environment.GetFolderPath(System.Environment.SpecialFolder.System)
     End Function
 
     '====Returns the All Users directory====
     Public Function GetAllUsersData() As String
 
-        Dim path As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.CommonApplicationData)
-        Return path
+        Return System.Environment.GetFolderPath(System.Environment.SpecialFolder.CommonApplicationData)
 
     End Function
 
