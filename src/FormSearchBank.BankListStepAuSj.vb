@@ -26,32 +26,32 @@ Partial Public Class FormSearchBank
 
         ' The 18 step names must stay aligned with pGrStep. ComboBankHzStep_SelectedIndexChanged
         ' uses the combo index directly as the pGrStep index.
-        For loopIndex = 0 To 17
+        For loopIndex = 0 To CGrStepMax
             Me.ComboBankHzStep.Items.Add(pStepName(loopIndex))
         Next
 
         'IFBWをコンボボックス設定
-        For loopIndex = 0 To 7
+        For loopIndex = 0 To CGrIfbwMax
             Me.ComboBankIfbw.Items.Add(pGrIfbwName(loopIndex))
         Next
 
         'HPFをコンボボックス設定
-        For loopIndex = 0 To 3
+        For loopIndex = 0 To CGrHpfMax
             Me.ComboBankHpf.Items.Add(pGrHpfName(loopIndex))
         Next
 
         'LPFをコンボボックス設定
-        For loopIndex = 0 To 3
+        For loopIndex = 0 To CGrLpfMax
             Me.ComboBankLpf.Items.Add(pGrLpfName(loopIndex))
         Next
 
         'DE-EMP.をコンボボックス設定 
-        For loopIndex = 0 To 4
+        For loopIndex = 0 To CGrDeEmphasisMax
             Me.ComboBankDeEmphasis.Items.Add(pGrDeEmphasisName(loopIndex))
         Next
 
         'AGCをコンボボックス設定
-        For loopIndex = 0 To 3
+        For loopIndex = 0 To CGrAgcMax
             Me.ComboBankAgc.Items.Add(pGrAgcName(loopIndex))
         Next
 
@@ -73,7 +73,7 @@ Partial Public Class FormSearchBank
 
             ' There are 20 rows, one per bank, numbered 0 to 19 to match the loop below.
             DataGridViewBank.RowCount = 20
-            For bankIndex = 0 To 19
+            For bankIndex = 0 To CGrBankMax
                 ' A new row's cell value is Nothing, which VB string comparison treats as equal to
                 ' "". Every empty row is filled, and rows already filled are left alone.
                 If DataGridViewBank.Rows(bankIndex).Cells(1).Value = "" Then
@@ -153,7 +153,7 @@ Partial Public Class FormSearchBank
             Me.Left = MainForm.Left
 
             ' 閉じている間に読み込んだバンクを表示し直す
-            For bankIndex As Integer = 0 To 19
+            For bankIndex As Integer = 0 To CGrBankMax
                 pGrBankList1DataSet(bankIndex)
             Next
             func35GRBankSet(pSelectSetBank)

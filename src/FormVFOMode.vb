@@ -26,39 +26,39 @@ Public Class FormVFOMode
 
         '--------------------< VFOの選択コンボボックスの設定 >------------------------
         '
-        For i = 0 To 17                                                   ' STEP
+        For i = 0 To CGrStepMax                                           ' STEP
             ComboHzStep.Items.Add(pStepName(i))
         Next i
         ' pGrStepNo must be 0 to 17 to match the 18 items added above. Load has no handler for an
         ' out-of-range index.
         ComboHzStep.SelectedIndex = pGrStepNo                             'ステップ設定
-        For i = 0 To 7                                                    ' IFBW
+        For i = 0 To CGrIfbwMax                                           ' IFBW
             ComboIfbw.Items.Add(pGrIfbwName(i))
         Next i
-        For i = 0 To 3                                                    ' Hpf
+        For i = 0 To CGrHpfMax                                            ' Hpf
             ComboHpf.Items.Add(pGrHpfName(i))
         Next i
         ' pGrHpf must be 0 to 3.
         ComboHpf.SelectedIndex = pGrHpf
-        For i = 0 To 3                                                    ' Lpf
+        For i = 0 To CGrLpfMax                                            ' Lpf
             ComboLpf.Items.Add(pGrLpfName(i))
         Next i
         ' pGrLpf must be 0 to 3.
         ComboLpf.SelectedIndex = pGrLpf
-        For i = 0 To 4                                                    ' De-E
+        For i = 0 To CGrDeEmphasisMax                                     ' De-E
             ComboDeEmphasis.Items.Add(pGrDeEmphasisName(i))
         Next i
         ' pGrDeEmphasis must be 0 to 4.
         ComboDeEmphasis.SelectedIndex = pGrDeEmphasis
-        For i = 0 To 3                                                    ' AGC
+        For i = 0 To CGrAgcMax                                            ' AGC
             ComboAgc.Items.Add(pGrAgcName(i))
         Next i
-        For wDy8 = 0 To 99
+        For wDy8 = 0 To CGrDelayTimeMax
             ' "/" is floating division, so item i reads i/10 seconds. For example, 0 gives "0.0"
             ' and 37 gives "3.7". The list index is therefore the delay in tenths of a second.
             ComboDelayTime.Items.Add((wDy8 / 10).ToString("0.0"))       ' DT
         Next wDy8
-        For i = 0 To 7                                                    ' CW
+        For i = 0 To CGrCwMax                                             ' CW
             ComboCw.Items.Add(pGrCwName(i))
         Next i
         ' pGrAgc must be 0 to 3.

@@ -249,7 +249,7 @@ ErrorGrBankNo:
 		' The selected bank starts as the bank number just loaded.
 		XCommonControl.pSelectSetBank = XCommonControl.pGrBankNo
 		
-		For ii = 0 To 19
+		For ii = 0 To XCommonControl.CGrBankMax
 			
 			' Gives two-digit key prefixes: ii 0 to 8 gives BANK01 to BANK09, and ii 9 to 19 gives
 			' BANK10 to BANK20. For example, ii = 4 reads BANK05LHZ.
@@ -414,7 +414,7 @@ ErrorQGrBankrtt:
 		' every title as changed and rewrite the file.
 		funcBankTitleRead()
 		
-		For ii = 0 To 19
+		For ii = 0 To XCommonControl.CGrBankMax
             ' The q banks are the baseline that initEditLastDataPut compares against.
             XCommonControl.qGrBank(ii) = XCommonControl.pGrBank(ii)
         Next ii
@@ -446,7 +446,7 @@ ErrorScanAutoSet:
 			
             If XCommonControl.fileFindCheck(kakuFile) Then
                 Dim SR As New System.IO.StreamReader(kakuFile, System.Text.Encoding.GetEncoding("shift_jis"))
-                For ii = 0 To 19
+                For ii = 0 To XCommonControl.CGrBankMax
                     ' Peek returns -1 at end of file.
                     If SR.Peek() < 0 Then Exit For
                     XCommonControl.pGrBank(ii).tt = SR.ReadLine()
@@ -516,7 +516,7 @@ ErrorQGrVfo:
 		End If
 		
 ErrorQGrBankNo: 
-		For ii = 0 To 19
+		For ii = 0 To XCommonControl.CGrBankMax
 			
 			' Uses the same BANK01 to BANK20 key prefixes as initEditDataGet, so the keys read and
 			' written match.
@@ -646,7 +646,7 @@ ErrorScanAutoSet:
             Dim ii As Integer
 
             comrevFalg = False
-            For ii = 0 To 19
+            For ii = 0 To XCommonControl.CGrBankMax
                 If XCommonControl.qGrBank(ii).tt <> XCommonControl.pGrBank(ii).tt Then
                     comrevFalg = True
                 End If
@@ -657,12 +657,12 @@ ErrorScanAutoSet:
                 ' False overwrites the file instead of appending, so line N always holds the title
                 ' of bank N-1.
                 Using wfilenum As New System.IO.StreamWriter(kakuFile, False, System.Text.Encoding.GetEncoding("shift_jis"))
-                    For ii = 0 To 19
+                    For ii = 0 To XCommonControl.CGrBankMax
                         wfilenum.WriteLine(XCommonControl.pGrBank(ii).tt)
                     Next
                 End Using
                 ' Only a written file counts as saved; after a failure the next save tries again.
-                For ii = 0 To 19
+                For ii = 0 To XCommonControl.CGrBankMax
                     XCommonControl.qGrBank(ii).tt = XCommonControl.pGrBank(ii).tt
                 Next
             End If

@@ -157,7 +157,7 @@ CONTIME2:
         Try
             funcCommandVfoGet = -1
             lCmdData = Mid(cmdStr, 2)
-            For lcount = 0 To 5
+            For lcount = 0 To CGrVfoMax
                 If (lCmdData = pGrVfoName(lcount)) Then
                     funcCommandVfoGet = lcount
                     pGrVfoNo = lcount

@@ -89,19 +89,19 @@ Partial Public Class MainForm
         'コンボボックスセット
 
         'ボリューム
-        For cnt = 0 To 255
-            ComboVol.Items.Add(CStr(CInt(cnt)))
+        For cnt = 0 To CGrVolMax
+            ComboVol.Items.Add(CStr(cnt))
         Next
 
         ComboVol.SelectedIndex = pGrVol
 
         'スケルチ
-        For cnt = 0 To 255
-            ComboSqueLevel.Items.Add(CStr(CInt(cnt)))
+        For cnt = 0 To CGrSqueDataMax
+            ComboSqueLevel.Items.Add(CStr(cnt))
         Next
 
         'DELAY TIM
-        For cnt = 0 To 99
+        For cnt = 0 To CGrDelayTimeMax
             ' The delay list holds 0.0 to 9.9 in tenths. Index 35 shows "3.5".
             ComboDelayTime.Items.Add((cnt / 10).ToString("0.0"))
         Next

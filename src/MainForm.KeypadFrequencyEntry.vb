@@ -141,7 +141,7 @@ Partial Public Class MainForm
         ' matches, it returns the current pGrStepNo.
         Try
             funcStepHzIndex = pGrStepNo
-            For iCnt As Integer = 0 To 17
+            For iCnt As Integer = 0 To CGrStepMax
                 If st = pGrStep(iCnt) Then
                     funcStepHzIndex = iCnt
                     Exit For
