@@ -160,7 +160,7 @@ Friend Module IniFileControl
 		Dim lpMinimumApplicationAddress As Long
 		Dim lpMaximumApplicationAddress As Long
 		Dim dwActiveProcessorMask As Long
-		Dim dwNumberOrfProcessors As Long
+		Dim dwNumberOfProcessors As Long
 		Dim dwProcessorType As Long
 		Dim dwAllocationGranularity As Long
 		Dim dwReserved As Long
@@ -642,17 +642,17 @@ ErrorScanAutoSet:
 
         Try
             Dim kakuFile As String
-            Dim comrevFalg As Boolean
+            Dim comrevFlag As Boolean
             Dim ii As Integer
 
-            comrevFalg = False
+            comrevFlag = False
             For ii = 0 To XCommonControl.CGrBankMax
                 If XCommonControl.qGrBank(ii).tt <> XCommonControl.pGrBank(ii).tt Then
-                    comrevFalg = True
+                    comrevFlag = True
                 End If
             Next
 			
-            If comrevFalg Then
+            If comrevFlag Then
                 kakuFile = dirCurStr & CXComITTFile
                 ' False overwrites the file instead of appending, so line N always holds the title
                 ' of bank N-1.

@@ -415,7 +415,7 @@ Module XCommonControl
         End Try
 
     End Sub
-    ' intial
+    ' initial
     Public Sub func35GRInitial()
 
         '---------------------------
@@ -722,7 +722,7 @@ Module XCommonControl
         End Try
 
     End Sub
-    ' mode change intial
+    ' mode change initial
     Public Sub func35GRComModeChange()
         Try
 

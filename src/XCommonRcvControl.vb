@@ -217,7 +217,7 @@ e_Exit:
 
     End Sub
 
-    '   functuib Step Data to No change
+    '   function Step Data to No change
     Public Function funcStepToNoChange(ByVal hzUlong As ULong) As Short
         Dim cnt As Integer
 

@@ -118,7 +118,7 @@ Module XSpectrumAna
         Dim hProcess As Integer
         Dim hThread As Integer
         Dim dwProcessId As Integer
-        Dim dwThreadIdAs As Integer
+        Dim dwThreadId As Integer
     End Structure
 
     ''' <summary>
